@@ -1,0 +1,55 @@
+Partial Class FrmH1003FT
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt商圏F As NnsTextBox.NnsTextBox
+    Friend WithEvents txt担当者T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt担当者F As NnsTextBox.NnsTextBox
+    Friend WithEvents txt加入店舗T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt加入店舗F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl期間買上額 As System.Windows.Forms.Label
+    Friend WithEvents lbl最終来店日 As System.Windows.Forms.Label
+    Friend WithEvents lbl集計期間 As System.Windows.Forms.Label
+    Friend WithEvents lblランク As System.Windows.Forms.Label
+    Friend WithEvents lbl地区 As System.Windows.Forms.Label
+    Friend WithEvents lbl職業 As System.Windows.Forms.Label
+    Friend WithEvents lbl結婚 As System.Windows.Forms.Label
+    Friend WithEvents lbl性別 As System.Windows.Forms.Label
+    Friend WithEvents lbl入会日付 As System.Windows.Forms.Label
+    Friend WithEvents lbl誕生月 As System.Windows.Forms.Label
+    Friend WithEvents lbl抽出リスト As System.Windows.Forms.Label
+    Friend WithEvents lbl商圏 As System.Windows.Forms.Label
+    Friend WithEvents lbl担当者 As System.Windows.Forms.Label
+    Friend WithEvents lbl加入店舗 As System.Windows.Forms.Label
+    Friend WithEvents lbl加入店舗F As System.Windows.Forms.Label
+    Friend WithEvents lbl加入店舗T As System.Windows.Forms.Label
+    Friend WithEvents lbl担当者F As System.Windows.Forms.Label
+    Friend WithEvents lbl担当者T As System.Windows.Forms.Label
+    Friend WithEvents lbl地区F As System.Windows.Forms.Label
+    Friend WithEvents lbl地区T As System.Windows.Forms.Label
+    Friend WithEvents lblランクF As System.Windows.Forms.Label
+    Friend WithEvents lblランクT As System.Windows.Forms.Label
+    Friend WithEvents lbl商圏F As System.Windows.Forms.Label
+    Friend WithEvents lbl商圏T As System.Windows.Forms.Label
+    Friend WithEvents lbl抽出リストF As System.Windows.Forms.Label
+    Friend WithEvents lbl抽出リストT As System.Windows.Forms.Label
+    Friend WithEvents lbl職業F As System.Windows.Forms.Label
+    Friend WithEvents lbl職業T As System.Windows.Forms.Label
+    Friend WithEvents lbl売上日付から As System.Windows.Forms.Label
+    Friend WithEvents cbo売上日付T As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo売上日付F As System.Windows.Forms.ComboBox
+    Friend WithEvents txt売上日付T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt売上日付F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl売上日付 As System.Windows.Forms.Label
+    Friend WithEvents lbl売上店舗から As System.Windows.Forms.Label
+    Friend WithEvents cbo売上店舗T As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo売上店舗F As System.Windows.Forms.ComboBox
+    Friend WithEvents txt売上店舗T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt売上店舗F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl売上店舗 As System.Windows.Forms.Label
+    Friend WithEvents lbl売上店舗F As System.Windows.Forms.Label
+    Friend WithEvents lbl売上店舗T As System.Windows.Forms.Label
+    Friend WithEvents lbl売上部門から As System.Windows.Forms.Label
+    Friend WithEvents cbo売上部門T As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo売上部門F As System.Windows.Forms.ComboBox
+    Friend WithEvents txt売上部門T As NnsTextBox.NnsTextBox
+End Class
