@@ -79,7 +79,7 @@ Partial Public Class FrmH1003FT
                 .mlngInitFrom = CLng(strData(13)) : .mlngInitTo = CLng(strData(14))
             End If
             ' The row needs at least 19 elements.
-            .mintWelvolorMaxByte = CInt(strData(15)) : .mintCopyFlag = CInt(strData(16)) : .mstrMemo1 = strData(17) : .mstrMemo2 = strData(18)
+            .mintNnsMaxByte = CInt(strData(15)) : .mintCopyFlag = CInt(strData(16)) : .mstrMemo1 = strData(17) : .mstrMemo2 = strData(18)
         End With
     End Sub
     '↑2014/06/16 追加範囲------------------------------------------

@@ -190,11 +190,11 @@ Partial Public Class FrmH1003FT
             If CInt(txt売上単価F.Text) > CInt(txt売上単価T.Text) Then
                 With gobjCommDB
                     ' The message is displayed even when the fetch fails, in which case
-                    ' mcntFPstrMsg keeps its earlier text.
+                    ' CntFP.mcntFPstrMsg keeps its earlier text.
                     If .FncGET_MSG(16, 16) = True Then
-                        mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    Call cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(5)
                     txt売上単価T.Focus()
                     gblnERR_On = True
                 End With
@@ -276,9 +276,9 @@ Partial Public Class FrmH1003FT
             If txt売上品番F.Text > txt売上品番T.Text Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
-                        mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    Call cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(5)
                     txt売上品番T.Focus()
                     gblnERR_On = True
                 End With
@@ -288,8 +288,8 @@ Partial Public Class FrmH1003FT
                 lbl売上品番T.Text = fncHINBAN_Nm_Get(strValue)
 
                 ' A valid range clears any range message left from before.
-                mcntFPstrMsg = ""
-                Call cntsubFP_Disp(5)
+                CntFP.mcntFPstrMsg = ""
+                Call CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
 
             End If
@@ -405,9 +405,9 @@ Partial Public Class FrmH1003FT
             If CInt(txt売上回数F.Text) > CInt(txt売上回数T.Text) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
-                        mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    Call cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(5)
                     txt売上回数T.Focus()
                     gblnERR_On = True
                 End With
@@ -474,9 +474,9 @@ Partial Public Class FrmH1003FT
             If CInt(txt売上店舗F.Text) > CInt(txt売上店舗T.Text) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
-                        mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    Call cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(5)
                     txt売上店舗T.Focus()
                     gblnERR_On = True
                 End With
@@ -484,8 +484,8 @@ Partial Public Class FrmH1003FT
                 intValue = txt売上店舗T.Text
                 lbl売上店舗T.Text = fncTenpo_Nm_Get(intValue)
 
-                mcntFPstrMsg = ""
-                Call cntsubFP_Disp(5)
+                CntFP.mcntFPstrMsg = ""
+                Call CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
 
             End If
@@ -621,15 +621,15 @@ Partial Public Class FrmH1003FT
             If CInt(Replace(txt売上日付F.Text, "/", "")) > CInt(Replace(txt売上日付T.Text, "/", "")) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
-                        mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    Call cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(5)
                     txt売上日付T.Focus()
                     gblnERR_On = True
                 End With
             Else
-                mcntFPstrMsg = ""
-                Call cntsubFP_Disp(5)
+                CntFP.mcntFPstrMsg = ""
+                Call CntFP.cntsubFP_Disp(5)
                 gblnERR_On = False
             End If
         End If
