@@ -4,7 +4,7 @@
 SET NAMES utf8mb4;
 
 INSERT INTO MSG (NO, MSG1, MSG2) VALUES (15, '該当する顧客データがありません。', '抽出条件を確認してください。');
-INSERT INTO MSG (NO, MSG1, MSG2) VALUES (16, '開始＞終了です。開始≦終了となるように入力してください。', '範囲の指定が正しくありません。');
+INSERT INTO MSG (NO, MSG1, MSG2) VALUES (16, '開始＞終了です。範囲を正しく入力してください。', '範囲の指定が正しくありません。');
 INSERT INTO MSG (NO, MSG1, MSG2) VALUES (18, '抽出件数が1000件を超えています。', '表示に時間がかかる場合があります。');
 INSERT INTO MSG (NO, MSG1, MSG2) VALUES (20, 'ファイルの書込みでエラーが発生しました。', '出力先を確認してください。');
 INSERT INTO MSG (NO, MSG1, MSG2) VALUES (21, '処理を取消しました。', '処理を取消しました。');
