@@ -45,12 +45,15 @@ Namespace WelvolorTextBox
         Public Property NnsCharMode As CHAR_MODE = CHAR_MODE.ﾄｸﾁｮｳﾅｼ
         Public Property NnsDecimal As Integer = 0
         Public Property NnsDefault As String = ""
+        ''' <summary>今のテキストが規則に反していれば True (テキストが変わるたびと離脱時に判定、空は正しい)</summary>
         Public Property NnsErrValue As Boolean = False
         Public Property NnsExitCheck As Boolean = True
+        ''' <summary>離脱時、数値なら Format(値, NnsFormat) で書き直す</summary>
         Public Property NnsFormat As String = ""
         Public Property NnsMaxValue As Decimal = Decimal.MaxValue
         Public Property NnsMinValue As Decimal = 0D
         Public Property NnsMsg As String = ""
+        ''' <summary>Enter で次のコントロールへ移る</summary>
         Public Property NnsNextFocus As Boolean = True
         Public Property NnsOnlyChar As String = ""
         Public Property NnsSelAll As Boolean = True

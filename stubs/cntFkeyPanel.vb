@@ -120,7 +120,7 @@ Namespace cntFkeyPanel
             Dim intLine As Integer = Math.Max(18, Height \ 4)
             Dim intGap As Integer = 8
             Dim intW As Integer = Math.Max(1, (Width - 4 - intGap * 2) \ 12)
-            mlblMsg.SetBounds(2, 0, Width - 4, intLine)
+            mlblMsg.SetBounds(2, 0, Math.Max(1, Width - 8 - Width \ 4), intLine)
             mpbrBar.SetBounds(Width - 2 - Width \ 4, 2, Width \ 4, intLine - 4)
             For intI As Integer = 1 To 12
                 mlblKey(intI).SetBounds(2 + (intI - 1) * intW + ((intI - 1) \ 4) * intGap, intLine + 2, intW - 2, Height - intLine - 4)
