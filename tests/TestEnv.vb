@@ -57,6 +57,10 @@ Public Module TestEnv
         If gobjCommDB.mcnnMate Is Nothing OrElse gobjCommDB.mcnnMate.State <> ConnectionState.Open Then
             gobjCommDB.mstrPATH = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
             Assert.True(gobjCommDB.pfc共通開始())
+            ' scripts/db.sh serves on $DB_PORT when it is set (a second checkout beside this one).
+            If Environment.GetEnvironmentVariable("DB_PORT") <> "" Then
+                gobjCommDB.Xml初期設定.Xmlオラクル = "127.0.0.1:" & Environment.GetEnvironmentVariable("DB_PORT") & "/H1003FT"
+            End If
             Assert.True(gobjCommDB.pfcDBOpen())
             gcnnMate = gobjCommDB.mcnnMate
         End If
@@ -70,12 +74,11 @@ Public Module TestEnv
 
     ''' <summary>Runs one statement of test data on the program's connection; values bind to :p0, :p1, ...</summary>
     Public Sub Sql(text As String, ParamArray v() As Object)
-        Using cmd As New OracleCommand(text, gobjCommDB.mcnnMate)
-            For i = 0 To v.Length - 1
-                cmd.Parameters.Add(New OracleParameter(":p" & i, v(i)))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
+        Dim cmd As New OracleCommand(text, gobjCommDB.mcnnMate)
+        For i = 0 To v.Length - 1
+            cmd.Parameters.Add(New OracleParameter(":p" & i, v(i)))
+        Next
+        cmd.ExecuteNonQuery()
     End Sub
 
     ''' <summary>Adds a live customer (history row CCD = CD) of company 1; more columns in cols with their values.</summary>
