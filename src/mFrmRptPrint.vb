@@ -1,14 +1,14 @@
 ''' <summary>
 ''' 顧客抽出リスト: the list report of the extraction list (Frm顧客抽出一覧_I keys 5 即印, 6 印字, 7 ＰＤＦ).
 ''' The list calls ShowDialog after setting gintPrintType and gPrintDBTable = New DataTable:
-''' 1 prints at once to the default printer, 2 shows this preview (its print button prints),
+''' 1 prints at once to the default printer, 2 shows the preview with 印刷 and 閉じる buttons,
 ''' 3 writes a PDF file (PDFsharp) to the file chosen in subPDFFile_Out.
 ''' Rows: the ticked (SEL) rows of gDBTable, copied into gPrintDBTable in grid order.
 ''' Columns: the header names of gudt帳票ヘッダー項目Data(gheaderIndex) that are not empty, each over
 ''' its column in mstr列. Title gHeaderTitle, staff glng担当者 and the date head every page.
 ''' </summary>
 Public Class mFrmRptPrint
-    Inherits PrintPreviewDialog
+    Inherits Form
 
     ' Column under header name n (1..31): 顧客番号, 顧客名, 性別, 電話番号, ランク, 地区, 最終来店日,
     ' 買上金額, ポイント, 郵便番号, 住所１, カナ名, 保1..保16, 住所２, 買上回数; 31 has none.
@@ -39,6 +39,10 @@ Public Class mFrmRptPrint
     End Structure
 
     Private WithEvents mdocRpt As New Printing.PrintDocument
+    ' Preview (gintPrintType 2). Mono's PrintPreviewDialog has no working print button, hence a form.
+    Private mctlPreview As New PrintPreviewControl
+    Private WithEvents mbtn印刷 As New Button
+    Private WithEvents mbtn閉じる As New Button
     Private mintPage As Integer
     Private mstr見出し(31) As String
 
@@ -60,10 +64,20 @@ Public Class mFrmRptPrint
         End With
 
         mdocRpt.DocumentName = gHeaderTitle
-        mdocRpt.DefaultPageSettings.Landscape = True
+        ' A4 landscape as a paper of its own shape: Mono's preview ignores the Landscape flag.
+        mdocRpt.DefaultPageSettings.PaperSize = New Printing.PaperSize("A4", 1169, 827)
         Me.Text = gHeaderTitle
-        Me.WindowState = FormWindowState.Maximized
-        Me.Document = mdocRpt
+        Me.Size = Screen.PrimaryScreen.WorkingArea.Size
+        Me.StartPosition = FormStartPosition.Manual
+        Me.Location = Screen.PrimaryScreen.WorkingArea.Location
+        Dim pnl As New Panel With {.Dock = DockStyle.Top, .Height = 36}
+        mbtn印刷.Text = "印刷" : mbtn印刷.SetBounds(4, 4, 90, 28)
+        mbtn閉じる.Text = "閉じる" : mbtn閉じる.SetBounds(100, 4, 90, 28)
+        pnl.Controls.AddRange({mbtn印刷, mbtn閉じる})
+        mctlPreview.Dock = DockStyle.Fill
+        mctlPreview.Document = mdocRpt
+        Me.Controls.Add(mctlPreview)
+        Me.Controls.Add(pnl)
 
         Select Case gintPrintType
             Case 1  '即印
@@ -73,6 +87,16 @@ Public Class mFrmRptPrint
                 subPDF_Write(IO.Path.Combine(gobjCommDB.mstrCSV_Write_Path, gobjCommDB.mstrCSV_Write_File_Name))
                 Me.Close()
         End Select
+    End Sub
+
+    Private Sub mbtn印刷_Click(sender As Object, e As EventArgs) Handles mbtn印刷.Click
+        mdocRpt.PrintController = New Printing.StandardPrintController
+        mdocRpt.Print()
+        Me.Close()
+    End Sub
+
+    Private Sub mbtn閉じる_Click(sender As Object, e As EventArgs) Handles mbtn閉じる.Click
+        Me.Close()
     End Sub
 
     Private Function fncPage_Max() As Integer
@@ -172,24 +196,29 @@ Public Class mFrmRptPrint
         mintPage = 0
     End Sub
 
-    ' Printer and preview: the same layout drawn with System.Drawing in points. The page is landscape;
-    ' Mono reports PageBounds (1/100 inch) unturned, so the longer side is taken as the width.
+    ' Printer and preview: the same layout drawn with System.Drawing. Under Mono, DrawString places its
+    ' box right only in the preview's unit of 1/100 inch and on the printer's page in points, where it
+    ' also draws fonts 100/72 times their size; both units are right under .NET.
     Private Sub mdocRpt_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles mdocRpt.PrintPage
         mintPage += 1
         Dim g As Graphics = e.Graphics
-        g.PageUnit = GraphicsUnit.Point
-        Dim dblW As Double = Math.Max(e.PageBounds.Width, e.PageBounds.Height) * 0.72
-        Dim dblH As Double = Math.Min(e.PageBounds.Width, e.PageBounds.Height) * 0.72
-        For Each udt As 印字項目 In fncPage_Layout(mintPage, dblW, dblH)
+        Dim k As Single = 100 / 72
+        Dim sngK As Single = 1
+        If Not mdocRpt.PrintController.IsPreview Then
+            g.PageUnit = GraphicsUnit.Point
+            k = 1
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then sngK = 0.72F
+        End If
+        For Each udt As 印字項目 In fncPage_Layout(mintPage, e.PageBounds.Width * 0.72, e.PageBounds.Height * 0.72)
             If udt.mintAlign = -1 Then
-                g.DrawLine(Pens.Black, CSng(udt.mdblX), CSng(udt.mdblY), CSng(udt.mdblX + udt.mdblW), CSng(udt.mdblY + udt.mdblH))
+                g.DrawLine(Pens.Black, CSng(udt.mdblX) * k, CSng(udt.mdblY) * k, CSng(udt.mdblX + udt.mdblW) * k, CSng(udt.mdblY + udt.mdblH) * k)
             Else
-                Using fnt As New Font(mstrFont, CSng(udt.mdblSize), FontStyle.Regular, GraphicsUnit.World),
+                Using fnt As New Font(mstrFont, CSng(udt.mdblSize) * sngK, FontStyle.Regular, GraphicsUnit.Point),
                       sf As New StringFormat(StringFormatFlags.NoWrap)
                     sf.LineAlignment = StringAlignment.Center
                     sf.Alignment = CType(udt.mintAlign, StringAlignment)
                     g.DrawString(udt.mstrText, fnt, Brushes.Black,
-                                 New RectangleF(CSng(udt.mdblX), CSng(udt.mdblY), CSng(udt.mdblW), CSng(udt.mdblH)), sf)
+                                 New RectangleF(CSng(udt.mdblX) * k, CSng(udt.mdblY) * k, CSng(udt.mdblW) * k, CSng(udt.mdblH) * k), sf)
                 End Using
             End If
         Next
