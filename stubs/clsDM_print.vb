@@ -47,26 +47,30 @@ Namespace clsDM_print
             doc.Print()
         End Sub
 
+        ' One label at the page's top left, in points. Mono draws fonts on a printer page 100/72 times
+        ' their size, hence the smaller sizes there.
         Private Sub subLabel_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
             Dim s As String() = mlstLabel(mintLabel)
             Dim g As Graphics = e.Graphics
-            g.PageUnit = GraphicsUnit.Millimeter
-            Dim x As Single = 15, y As Single = 15
-            Using f10 As New Font(mstrFont, 10, FontStyle.Regular, GraphicsUnit.Point),
-                  f14 As New Font(mstrFont, 14, FontStyle.Regular, GraphicsUnit.Point)
+            g.PageUnit = GraphicsUnit.Point
+            Dim sngK As Single = 1
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then sngK = 0.72F
+            Dim x As Single = 42, y As Single = 42
+            Using f10 As New Font(mstrFont, 10 * sngK, FontStyle.Regular, GraphicsUnit.Point),
+                  f14 As New Font(mstrFont, 14 * sngK, FontStyle.Regular, GraphicsUnit.Point)
                 Dim strZip As String = Replace(s(0).Normalize(Text.NormalizationForm.FormKC), "-", "")
                 If Len(strZip) = 7 Then strZip = Left(strZip, 3) & "-" & Mid(strZip, 4)
                 g.DrawString("〒" & strZip, f10, Brushes.Black, x, y)
-                y += 8
+                y += 22
                 For a As Integer = 1 To 3
                     If Trim(s(a)) <> "" Then
-                        g.DrawString(Trim(s(a)), f10, Brushes.Black, x + 5, y)
-                        y += 6
+                        g.DrawString(Trim(s(a)), f10, Brushes.Black, x + 14, y)
+                        y += 16
                     End If
                 Next
-                y += 3
-                g.DrawString(Trim(s(4)) & "　様", f14, Brushes.Black, x + 10, y)
-                y += 10
+                y += 8
+                g.DrawString(Trim(s(4)) & "　様", f14, Brushes.Black, x + 28, y)
+                y += 28
                 If mblnJPOSTBAR_OFF = False Then
                     g.DrawString(fncBarcode_Digits(s), f10, Brushes.Black, x, y)
                 End If
