@@ -25,7 +25,7 @@ Public Class mFrmRptPrint
         90, 40, 40}
 
     Private Const mstrFont As String = "Noto Sans CJK JP"
-    Private Const mstrFontFile As String = "/usr/share/fonts/opentype/noto/NotoSansCJK-Regular.ttc"
+    Private Const mstrFontFile As String = "/usr/share/fonts/opentype/ipaexfont-gothic/ipaexg.ttf"
     Private Const mintPage行数 As Integer = 30  ' rows per page
     Private Const mdbl余白 As Double = 28       ' page margin (points)
     Private Const mdbl行高 As Double = 15       ' row height (points)
@@ -259,8 +259,8 @@ Public Class mFrmRptPrint
     End Sub
 
     ''' <summary>
-    ''' Gives PDFsharp the Japanese face of the Noto Sans CJK collection (package fonts-noto-cjk) for every
-    ''' font. PDFsharp reads single fonts only, so the face is cut out of the .ttc collection.
+    ''' Gives PDFsharp the IPAex Gothic font (package fonts-ipaexfont-gothic) for every font: a single
+    ''' TrueType font, which PDFsharp embeds as a subset.
     ''' </summary>
     Private Class clsFontResolver
         Implements PdfSharp.Fonts.IFontResolver
@@ -270,35 +270,8 @@ Public Class mFrmRptPrint
         End Function
 
         Public Function GetFont(faceName As String) As Byte() Implements PdfSharp.Fonts.IFontResolver.GetFont
-            Return fncTTC_Face(IO.File.ReadAllBytes(mstrFontFile), 0)  ' face 0 = JP
+            Return IO.File.ReadAllBytes(mstrFontFile)
         End Function
 
-        ' Face intNo of a collection as a standalone font: its table directory followed by its tables.
-        Private Shared Function fncTTC_Face(ByVal b As Byte(), ByVal intNo As Integer) As Byte()
-            Dim intPos As Integer = fncU32(b, 12 + 4 * intNo)
-            Dim intCnt As Integer = (CInt(b(intPos + 4)) << 8) Or b(intPos + 5)
-            Dim intHdr As Integer = 12 + 16 * intCnt
-            Dim ms As New IO.MemoryStream
-            ms.Write(b, intPos, intHdr)
-            Dim intOff(intCnt - 1) As Integer
-            For i As Integer = 0 To intCnt - 1
-                intOff(i) = CInt(ms.Length)
-                ms.Write(b, fncU32(b, intPos + 12 + 16 * i + 8), fncU32(b, intPos + 12 + 16 * i + 12))
-                While ms.Length Mod 4 <> 0
-                    ms.WriteByte(0)
-                End While
-            Next
-            Dim bytOut As Byte() = ms.ToArray()
-            For i As Integer = 0 To intCnt - 1
-                Dim p As Integer = 12 + 16 * i + 8
-                bytOut(p) = CByte((intOff(i) >> 24) And 255) : bytOut(p + 1) = CByte((intOff(i) >> 16) And 255)
-                bytOut(p + 2) = CByte((intOff(i) >> 8) And 255) : bytOut(p + 3) = CByte(intOff(i) And 255)
-            Next
-            Return bytOut
-        End Function
-
-        Private Shared Function fncU32(ByVal b As Byte(), ByVal p As Integer) As Integer
-            Return (CInt(b(p)) << 24) Or (CInt(b(p + 1)) << 16) Or (CInt(b(p + 2)) << 8) Or b(p + 3)
-        End Function
     End Class
 End Class
