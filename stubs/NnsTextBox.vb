@@ -85,9 +85,10 @@ Namespace WelvolorTextBox
             Return mencSJIS.GetByteCount(strText)
         End Function
 
-        ''' <summary>桁区切りを除いた値の文字列 (自由入力以外)</summary>
+        ''' <summary>桁区切りを除いた値の文字列 (自由入力以外)。日付は区切りの / も除く (NnsMaxByte 8 = yyyymmdd)</summary>
         Private Function fncValueText() As String
             If NnsMode = USE_MODE.全て Then Return Text
+            If NnsMode = USE_MODE.日付 Then Return Text.Replace("/", "")
             Return Text.Replace(",", "")
         End Function
 
