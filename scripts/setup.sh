@@ -1,10 +1,13 @@
 #!/bin/bash
 # Installs what a fresh Debian machine lacks for building, testing and starting H1003FT.
 set -e
-pkgs="mono-devel xvfb xauth mariadb-server fonts-noto-cjk cups printer-driver-cups-pdf"
+pkgs="mono-devel xvfb xauth mariadb-server fonts-noto-cjk fonts-ipafont-gothic cups printer-driver-cups-pdf"
 missing=""
 for p in $pkgs; do dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"; done
 if [ -n "$missing" ]; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
 fi
+# The forms' Japanese Windows fonts -> IPA fonts (see the file).
+cmp -s "$(dirname "$0")/fonts-ms.conf" /etc/fonts/conf.d/60-h1003ft-ms-fonts.conf ||
+    { cp "$(dirname "$0")/fonts-ms.conf" /etc/fonts/conf.d/60-h1003ft-ms-fonts.conf && fc-cache -f >/dev/null; }
