@@ -25,7 +25,7 @@ Public Class mFrmRptPrint
         90, 40, 40}
 
     Private Const mstrFont As String = "Noto Sans CJK JP"
-    Private Const mstrFontFile As String = "/usr/share/fonts/opentype/ipaexfont-gothic/ipaexg.ttf"
+    Private Const mstrFontFile As String = "/usr/share/fonts/opentype/ipafont-gothic/ipag.ttf"
     Private Const mintPage行数 As Integer = 30  ' rows per page
     Private Const mdbl余白 As Double = 28       ' page margin (points)
     Private Const mdbl行高 As Double = 15       ' row height (points)
@@ -259,7 +259,7 @@ Public Class mFrmRptPrint
     End Sub
 
     ''' <summary>
-    ''' Gives PDFsharp the IPAex Gothic font (package fonts-ipaexfont-gothic) for every font: a single
+    ''' Gives PDFsharp the IPA Gothic font (package fonts-ipafont-gothic) for every font: a single
     ''' TrueType font, which PDFsharp embeds as a subset.
     ''' </summary>
     Private Class clsFontResolver
