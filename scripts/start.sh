@@ -6,7 +6,7 @@ bash scripts/setup.sh
 bash scripts/db.sh
 bash scripts/printer.sh
 dotnet build src/H1003FT.vbproj
-export MONO_IOMAP=all
+export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/scripts/fonts.conf"
 if [ -n "$DISPLAY" ]; then
     mono src/bin/Debug/net48/H1003FT.exe
 else
