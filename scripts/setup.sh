@@ -8,6 +8,3 @@ if [ -n "$missing" ]; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
 fi
-# The forms' Japanese Windows fonts -> IPA fonts (see the file).
-cmp -s "$(dirname "$0")/fonts-ms.conf" /etc/fonts/conf.d/60-h1003ft-ms-fonts.conf ||
-    { cp "$(dirname "$0")/fonts-ms.conf" /etc/fonts/conf.d/60-h1003ft-ms-fonts.conf && fc-cache -f >/dev/null; }
