@@ -17,6 +17,8 @@ Namespace FrmMCalendar
             Me.MinimizeBox = False : Me.MaximizeBox = False
             Me.KeyPreview = True
             mclMCalender1.MaxSelectionCount = 1
+            ' Mono draws no day numbers with its default font (DejaVu Sans); the CJK font gives cells tall enough.
+            mclMCalender1.Font = New Font("Noto Sans CJK JP", 9)
             mclMCalender1.Location = New Point(4, 4)
             Me.Controls.Add(mclMCalender1)
             Dim intTop As Integer = mclMCalender1.Bottom + 6
