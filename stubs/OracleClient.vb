@@ -212,9 +212,13 @@ Namespace Oracle.DataAccess.Client
         End Property
 
         Public Function GetSchemaTable() As DataTable Implements IDataReader.GetSchemaTable
+            ' Oracle describes the expressions of a select list (NVL, literals, sums) as nullable, where
+            ' MariaDB calls them NOT NULL. Every column is reported nullable, so the one table the program
+            ' loads each query into (gDBTable) takes the rows of the next query.
             Dim dt As DataTable = mRd.GetSchemaTable()
             For Each row As DataRow In dt.Rows
                 If fncNumeric(CType(row("DataType"), Type)) Then row("DataType") = GetType(Decimal)
+                row("AllowDBNull") = True
             Next
             Return dt
         End Function
