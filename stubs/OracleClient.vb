@@ -215,6 +215,9 @@ Namespace Oracle.DataAccess.Client
             Dim dt As DataTable = mRd.GetSchemaTable()
             For Each row As DataRow In dt.Rows
                 If fncNumeric(CType(row("DataType"), Type)) Then row("DataType") = GetType(Decimal)
+                ' Oracle describes a computed column (NVL(..), constants) as nullable; MariaDB says NOT NULL,
+                ' which DataTable.Load would turn into constraints on the reused gDBTable.
+                If row("BaseTableName").ToString() = "" Then row("AllowDBNull") = True
             Next
             Return dt
         End Function

@@ -224,12 +224,12 @@ Namespace clsCommDB
         End Sub
 
         '==========================================================
-        ' 1行書出し (Shift_JIS, CRLF)。blnAppend = False で新規作成
+        ' 1行書出し (Shift_JIS, CRLF; 既に CRLF で終わる行はそのまま)。blnAppend = False で新規作成
         '==========================================================
         Public Function pfcCSV_Write_Item(ByVal strPROG As String, ByVal blnAppend As Boolean, ByVal strLine As String) As Boolean
             Try
                 Using sw As New System.IO.StreamWriter(mstrCSV_Write_File_Name, blnAppend, Shift_JIS)
-                    sw.Write(strLine & vbCrLf)
+                    sw.Write(strLine & If(strLine.EndsWith(vbCrLf), "", vbCrLf))
                 End Using
             Catch ex As Exception
                 psbログ出力ERR(strPROG, "", ex)
