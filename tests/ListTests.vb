@@ -97,6 +97,8 @@ Public Class ListTests
                                           Assert.Equal("3,1,2", Cds(l))
                                           Assert.Equal("3", l.lbl抽出.Text)
                                           Assert.Equal("3", l.lbl対象.Text)
+                                          ' Every row starts ticked, with a value the check box column paints as a tick.
+                                          Assert.All(l.dgvBody.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal(True, r.Cells("対象").Value))
                                           For Each r As DataRow In l.dtbOutTable.Rows
                                               For h = 1 To 16
                                                   Assert.Equal(If(CLng(r("CD")) = 1 AndAlso h = 2, 5D, 0D), CDec(r("HOYU" & h)))
