@@ -212,7 +212,9 @@ Public Class ListTests
 
     <Fact>
     Public Sub F8_CancelledDialogWritesNothing()
-        Dim dir = NewDir()
+        ' The dialog opens on the program folder with the name 顧客抽出リスト.csv.
+        Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "顧客抽出リスト.csv")
+        IO.File.Delete(file)
         Ui(Sub()
                Dim m = Extracted()
                F12(m, gFrm顧客抽出一覧_I, Sub(l)
@@ -222,7 +224,7 @@ Public Class ListTests
                                       End Sub)
                m.Close()
            End Sub)
-        Assert.Empty(IO.Directory.GetFiles(dir))
+        Assert.False(IO.File.Exists(file))
     End Sub
 
     <Fact>
