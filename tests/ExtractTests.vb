@@ -12,14 +12,12 @@ Public Class ExtractTests
     ' Empties the tables, writes the settings file and shows the main window.
     Private Sub Open()
         Reset()
-        gdtbKMF = New DataTable     ' the program creates its columns once per window it shows
         If Not IO.File.Exists(mstrXml) Then OpenMain().Close()
         Dim sjis = Text.Encoding.GetEncoding("shift_jis")
         Dim s = IO.File.ReadAllText(mstrXml, sjis)
         s = Text.RegularExpressions.Regex.Replace(s, "(<Xml売上部門>[^,]*,[^,]*,)0001", "${1}0010")
         s = Text.RegularExpressions.Regex.Replace(s, "(<Xml発行店舗>[^,]*,[^,]*,)0000", "${1}0001")
         IO.File.WriteAllText(mstrXml, s, sjis)
-        gdtbKMF = New DataTable
         f = OpenMain()
     End Sub
 

@@ -3,16 +3,6 @@
 ' dialog and the calendar, each driven through the main form's own handlers.
 Public Class FreeTests
 
-    ' The screen loads each master table once (while its global is Nothing) and adds its columns to
-    ' gdtbKMF, and a look-up leaves gblnChk_Cancel set: start as a fresh program does.
-    Private Shared Function Open() As FrmH1003FT
-        gdtbKMF = New DataTable
-        gblnChk_Cancel = False
-        gdtbTenpo = Nothing : gdtbTanto = Nothing : gdtbBumon = Nothing : gdtbZipMF = Nothing : gdtbChiku = Nothing
-        gdtbRank = Nothing : gdtbSyoken = Nothing : gdtbLstNm = Nothing : gdtbSykgy = Nothing
-        Return OpenMain()
-    End Function
-
     ' Types v into box and leaves it: the box's LostFocus runs. (Raised directly: under Xvfb without a window
     ' manager, X focus no longer follows Focus() once an earlier form's modal dialog has closed.) Entering the
     ' box ran the previous box's LostFocus, which leaves gblnChk_Cancel at that box's NnsErrValue (False).
@@ -58,7 +48,7 @@ Public Class FreeTests
                    Dim v = r.Split(","c)
                    Sql("INSERT INTO KMFSUB (KAISYA, CCD, MAIN, SUB, VALUE1, DELDATE) VALUES (1, :p0, :p1, :p2, 0, :p3)", CLng(v(0)), CInt(v(1)), CLng(v(2)), CLng(v(3)))
                Next
-               Dim f = Open()
+               Dim f = OpenMain()
                Assert.Equal("趣味*:", f.ItemFreeKbn2.NameButton.Text)
                Assert.Equal("*:", f.ItemFreeKbn1.NameButton.Text)
                Dim listed As String = Nothing
@@ -97,7 +87,7 @@ Public Class FreeTests
                    Dim v = r.Split(","c)
                    Sql("INSERT INTO KMFSUB (KAISYA, CCD, MAIN, SUB, VALUE1, DELDATE) VALUES (1, :p0, 1, :p1, :p2, :p3)", CLng(v(0)), CLng(v(1)), CDec(v(2)), CLng(v(3)))
                Next
-               Dim f = Open()
+               Dim f = OpenMain()
                Assert.Equal("車 :", f.ItemHoyu3.ItemText)
                f.rbn全対象.Checked = True
                f.Tab選択.SelectedIndex = 1
@@ -121,7 +111,7 @@ Public Class FreeTests
                Sql("INSERT INTO TENPO (KAISYA, CD, NM) VALUES (1, 2, '支店')")
                Sql("INSERT INTO TENPO (KAISYA, CD, NM, DELDATE) VALUES (1, 3, '閉店', 20250101)")
                Sql("INSERT INTO TANTO (KAISYA, CD, NM) VALUES (1, 5, '鈴木')")
-               Dim f = Open()
+               Dim f = OpenMain()
                Type(f.txt加入店舗F, "2")
                Assert.Equal("支店", f.lbl加入店舗F.Text)
                Type(f.txt加入店舗F, "3")
@@ -157,7 +147,7 @@ Public Class FreeTests
                Reset()
                Sql("INSERT INTO ZIPMF (CD, NM) VALUES (1000001, '東京都千代田区千代田')")
                Sql("INSERT INTO ZIPMF (CD, NM) VALUES (5300001, '大阪府大阪市北区梅田')")
-               Dim f = Open()
+               Dim f = OpenMain()
                Type(f.txt郵便番号F, "1000001")
                Assert.Equal("100-0001", f.txt郵便番号F.Text)
                Assert.Equal("東京都千代田区千代田", f.lbl郵便番号F.Text)
@@ -179,7 +169,7 @@ Public Class FreeTests
                    Dim v = r.Split(","c)
                    Sql("INSERT INTO SNAME (KAISYA, MAIN, SUB, NM) VALUES (1, :p0, :p1, :p2)", CInt(v(0)), CLng(v(1)), v(2))
                Next
-               Dim f = Open()
+               Dim f = OpenMain()
                f.ActiveControl = f.txt地区F
                Dim seen = Pick(0)
                Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Home))
@@ -204,7 +194,7 @@ Public Class FreeTests
     Public Sub カレンダー_選んだ日付が入り取消では変わらない()
         Ui(Sub()
                Reset()
-               Dim f = Open()
+               Dim f = OpenMain()
                f.ActiveControl = f.txt入会日付F
                OnDialog(Of FrmMCalendar.mFrmMCalendar)(Sub(d)
                                                            d.mclMCalender1.SetDate(New Date(2026, 3, 4))
@@ -228,7 +218,7 @@ Public Class FreeTests
                Sql("INSERT INTO SYOHN (KAISYA, TENPO, CD, NM) VALUES (1, 0, 4901, '商品A')")
                Sql("INSERT INTO HINBAN (KAISYA, HINBAN, NM) VALUES (1, 'A001', '品番A')")
                Sql("INSERT INTO BUMON (KAISYA, CD, NM) VALUES (1, 8, '衣料')")
-               Dim f = Open()
+               Dim f = OpenMain()
                f.rbn全対象.Checked = True
                f.Tab選択.SelectedIndex = 1
                Application.DoEvents()

@@ -33,13 +33,6 @@ Public Class KeysTests
                                                   End Sub)
     End Sub
 
-    ''' <summary>OpenMain as a new process of the program has it: the Shown handler adds the columns of
-    ''' gdtbKMF, which is created once per process.</summary>
-    Private Shared Function Open() As FrmH1003FT
-        gdtbKMF = New DataTable
-        Return OpenMain()
-    End Function
-
     Private Shared Function KeyTexts(f As FrmH1003FT) As String
         Return String.Join("|", f.CntFP.Controls.OfType(Of Label)().Select(Function(l) l.Text.Replace(vbCrLf, " ")))
     End Function
@@ -49,7 +42,7 @@ Public Class KeysTests
         Ui(Sub()
                Reset()
                Kmf(5, "顧客5")
-               Dim f = Open()
+               Dim f = OpenMain()
                Try
                    Assert.Equal("1", f.CntHP.mcntHP_NAME(8))
                    Assert.Equal("山田", f.CntHP.mcntHP_NAME(9))
@@ -98,7 +91,7 @@ Public Class KeysTests
                gobjCommDB.Xml初期設定.Xml担当者 = 0
                ' Start: the first look-up is cancelled, the second one chooses staff 2 (password 55).
                OnStaff(0, Sub() OnStaff(2, Sub() OnPassWord("55")))
-               Dim f = Open()
+               Dim f = OpenMain()
                Try
                    Assert.Equal("2", f.CntHP.mcntHP_NAME(8))
                    Assert.Equal("佐藤", f.CntHP.mcntHP_NAME(9))

@@ -14,7 +14,6 @@ Public Class ListTests
 
     ' The main window as the program opens it once (its Shown adds gdtbKMF's columns), extracting with F11.
     Private Function Main() As FrmH1003FT
-        gdtbKMF = New DataTable
         Dim m = OpenMain()
         m.CntFP.cntFkey_Down_Chk(11)
         Return m

@@ -22,9 +22,6 @@ Public Class PrintTests
                      End Try
                      l.CntFP.cntFkey_Down_Chk(1)
                  End Sub
-        ' a fresh program's tables: the main form adds its columns to gdtbKMF at start, and its F11 loads
-        ' into gDBTable, which the list leaves with its own columns
-        gdtbKMF = New DataTable : gDBTable = New DataTable
         Ui(Sub()
                Dim f = OpenMain()
                f.CntFP.cntFkey_Down_Chk(11)

@@ -95,8 +95,14 @@ Public Module TestEnv
             "VALUES (1, :p0, :p1, :p2, 1, :p3, 1, :p4, :p5, 0, :p6, :p6, 0, 0)", kyaku, sDate, tenpo, denp, bumon, hinban, urkei)
     End Sub
 
-    ''' <summary>Shows the main window as the program starts it and lets its Shown handler run.</summary>
+    ''' <summary>Shows the main window as the program starts it and lets its Shown handler run. The
+    ''' program opens it once per run: its Shown adds gdtbKMF's columns, the screen loads each master table
+    ''' while its global is Nothing and a look-up leaves gblnChk_Cancel set, so start as a fresh program.</summary>
     Public Function OpenMain() As FrmH1003FT
+        gdtbKMF = New DataTable : gDBTable = New DataTable
+        gblnChk_Cancel = False
+        gdtbTenpo = Nothing : gdtbTanto = Nothing : gdtbBumon = Nothing : gdtbZipMF = Nothing : gdtbChiku = Nothing
+        gdtbRank = Nothing : gdtbSyoken = Nothing : gdtbLstNm = Nothing : gdtbSykgy = Nothing
         Dim f As New FrmH1003FT
         f.Show()
         Application.DoEvents()
