@@ -2,6 +2,7 @@
 ' Reads the table SYOHN (KAISYA, TENPO, CD -> NM) through mcnnMate.
 Namespace clsSyohn
     Public Class mclsSyohn
+        Inherits clsMaster.mclsMaster
         Public Structure SYOHN
             Public mintKAISYA As Integer
             Public mintTENPO As Integer
@@ -9,8 +10,6 @@ Namespace clsSyohn
             Public mstrNM As String
         End Structure
 
-        Public mcnnMate As Oracle.DataAccess.Client.OracleConnection
-        Public mobjcommDB As clsCommDB.mclsCommDB
         Public mudtSYOHN(0) As SYOHN
 
         Public Sub sub商品_Clear_All()
@@ -19,11 +18,8 @@ Namespace clsSyohn
 
         ' Looks up mudtSYOHN(0) by its KAISYA, TENPO, CD: sets mstrNM; returns whether found.
         Public Function fnc商品_get() As Boolean
-            Dim cmd As New Oracle.DataAccess.Client.OracleCommand("SELECT NM FROM SYOHN WHERE KAISYA = :KAISYA AND TENPO = :TENPO AND CD = :CD AND DELDATE = 0", mcnnMate)
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":KAISYA", mudtSYOHN(0).mintKAISYA))
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":TENPO", mudtSYOHN(0).mintTENPO))
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":CD", mudtSYOHN(0).mlngCD))
-            Using rd = cmd.ExecuteReader()
+            Using rd = fncReader("SELECT NM FROM SYOHN WHERE KAISYA = :p0 AND TENPO = :p1 AND CD = :p2 AND DELDATE = 0",
+                                 mudtSYOHN(0).mintKAISYA, mudtSYOHN(0).mintTENPO, mudtSYOHN(0).mlngCD)
                 If Not rd.Read() Then Return False
                 mudtSYOHN(0).mstrNM = rd("NM").ToString
             End Using
