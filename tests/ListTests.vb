@@ -125,7 +125,7 @@ Public Class ListTests
     End Sub
 
     <Fact>
-    Public Sub ClickOnTick_TogglesRowAndCount()
+    Public Sub ClickOnTick_TogglesRowAndCount_F11None_F10All()
         Ui(Sub()
                Dim m = Extracted()
                F12(m, gFrm顧客抽出一覧_I, Sub(l)
@@ -135,16 +135,6 @@ Public Class ListTests
                                           ClickTick(l, 1)
                                           Assert.Equal("1,1,1", Ticks(l))
                                           Assert.Equal("3", l.lbl対象.Text)
-                                      End Sub)
-               m.Close()
-           End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub F11None_F10All()
-        Ui(Sub()
-               Dim m = Extracted()
-               F12(m, gFrm顧客抽出一覧_I, Sub(l)
                                           l.CntFP.cntFkey_Down_Chk(11)
                                           Assert.Equal("0,0,0", Ticks(l))
                                           Assert.Equal("0", l.lbl対象.Text)
