@@ -59,7 +59,7 @@ Public Module TestEnv
             Assert.True(gobjCommDB.pfc共通開始())
             ' scripts/db.sh serves on $DB_PORT when it is set (a second checkout beside this one).
             If Environment.GetEnvironmentVariable("DB_PORT") <> "" Then
-                gobjCommDB.Xml初期設定.Xmlオラクル = "127.0.0.1:" & Environment.GetEnvironmentVariable("DB_PORT") & "/H1003FT"
+                gobjCommDB.Xml初期設定.Xmlオラクル = Text.RegularExpressions.Regex.Replace(gobjCommDB.Xml初期設定.Xmlオラクル, ":\d+/", ":" & Environment.GetEnvironmentVariable("DB_PORT") & "/")
             End If
             Assert.True(gobjCommDB.pfcDBOpen())
             gcnnMate = gobjCommDB.mcnnMate
