@@ -57,10 +57,6 @@ Public Module TestEnv
         If gobjCommDB.mcnnMate Is Nothing OrElse gobjCommDB.mcnnMate.State <> ConnectionState.Open Then
             gobjCommDB.mstrPATH = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
             Assert.True(gobjCommDB.pfc共通開始())
-            ' scripts/db.sh serves on $DB_PORT when it is set (a second checkout beside this one).
-            If Environment.GetEnvironmentVariable("DB_PORT") <> "" Then
-                gobjCommDB.Xml初期設定.Xmlオラクル = Text.RegularExpressions.Regex.Replace(gobjCommDB.Xml初期設定.Xmlオラクル, ":\d+/", ":" & Environment.GetEnvironmentVariable("DB_PORT") & "/")
-            End If
             Assert.True(gobjCommDB.pfcDBOpen())
             gcnnMate = gobjCommDB.mcnnMate
         End If
