@@ -3,10 +3,14 @@
 #   scripts/db.sh          start if not running; load db/*.sql when the schema is missing
 #   scripts/db.sh reload   start if not running; (re)load db/*.sql (drops and recreates the tables)
 #   scripts/db.sh stop     stop the server
-# Data, socket, pid and log live in .db/ under the repo. Port: $DB_PORT, default 33306.
+# Data, socket, pid and log live in .db/ under the repo.
 set -e
 cd "$(dirname "$0")/.."
-D="$PWD/.db"; SOCK="$D/mysqld.sock"; PORT="${DB_PORT:-33306}"; ME="$(id -un)"
+D="$PWD/.db"; SOCK="$D/mysqld.sock"; ME="$(id -un)"
+# Port, user and password as the program's settings file names them (Xmlオラクル = host:port/database).
+INI=src/INI/H1003FT_初期設定.xml
+ini() { LC_ALL=C sed -n "s:.*<$1>\(.*\)</$1>.*:\1:p" "$INI"; }
+PORT=$(LC_ALL=C sed -n 's:.*>[^<]*\:\([0-9]*\)/[^<]*<.*:\1:p' "$INI"); DBUSER=$(ini XmlDB_USER); DBPASS=$(ini XmlDB_PASSWORD)
 PATH="$PATH:/usr/sbin:/usr/local/sbin"
 sql() { mariadb --no-defaults -u"$ME" --socket="$SOCK" "$@"; }
 up() { sql -e 'SELECT 1' >/dev/null 2>&1; }
@@ -28,11 +32,11 @@ if ! up; then
   i=0; until up; do i=$((i+1)); [ $i -lt 300 ] || { cat "$D/mysqld.log" >&2; exit 1; }; sleep 0.2; done
 fi
 
-sql <<'SQL'
+sql <<SQL
 CREATE DATABASE IF NOT EXISTS H1003FT CHARACTER SET utf8mb4 COLLATE utf8mb4_bin;
-CREATE USER IF NOT EXISTS 'h1003ft'@'127.0.0.1' IDENTIFIED BY 'h1003ft';
-CREATE USER IF NOT EXISTS 'h1003ft'@'localhost' IDENTIFIED BY 'h1003ft';
-GRANT ALL ON H1003FT.* TO 'h1003ft'@'127.0.0.1', 'h1003ft'@'localhost';
+CREATE USER IF NOT EXISTS '$DBUSER'@'127.0.0.1' IDENTIFIED BY '$DBPASS';
+CREATE USER IF NOT EXISTS '$DBUSER'@'localhost' IDENTIFIED BY '$DBPASS';
+GRANT ALL ON H1003FT.* TO '$DBUSER'@'127.0.0.1', '$DBUSER'@'localhost';
 SQL
 
 if [ "$1" = reload ] || [ -z "$(sql -N H1003FT -e "SHOW TABLES LIKE 'KMF'")" ]; then

@@ -18,7 +18,6 @@ Public Class FrmFreeSelection
 
     Private mintFreeKbn As FreeKbn
     Private mobjSName As clsSName.mclsSName
-    Private mdtbName As DataTable
 
     Private clbName As New CheckedListBox
     Private btnOK As New Button
@@ -57,23 +56,21 @@ Public Class FrmFreeSelection
     ''' 区分の名称（SUB 1 以上）を一覧にし、selected のコードにチェックを付けて表示する。
     ''' </summary>
     Public Overloads Function ShowDialog(ByVal title As String, ByVal selected As List(Of Integer)) As DialogResult
-        Dim KEY_COL(0) As DataColumn
+        Dim dtbName As New DataTable
 
         Me.Text = title
 
-        mdtbName = New DataTable
-        KEY_COL(0) = mdtbName.Columns.Add("CD", System.Type.GetType("System.Int64"))
-        mdtbName.PrimaryKey = KEY_COL
-        mdtbName.Columns.Add("NM", System.Type.GetType("System.String"))
+        dtbName.Columns.Add("CD", System.Type.GetType("System.Int64"))
+        dtbName.Columns.Add("NM", System.Type.GetType("System.String"))
         With mobjSName
             .mintKaisya = gintIni会社
             .mintMain = CInt(mintFreeKbn)
-            .fncSNAME_DataTable_Get_NM(mdtbName)
+            .fncSNAME_DataTable_Get_NM(dtbName)
         End With
 
         ' SUB 0 は区分自体の名称なので選択肢にしない
         clbName.Items.Clear()
-        For Each dtr As DataRow In mdtbName.Select("CD > 0", "CD")
+        For Each dtr As DataRow In dtbName.Select("CD > 0", "CD")
             Dim intCd As Integer = CInt(dtr("CD"))
             Dim blnChk As Boolean = selected IsNot Nothing AndAlso selected.Contains(intCd)
             clbName.Items.Add(New 区分名称(intCd, dtr("NM").ToString.Trim), blnChk)

@@ -190,7 +190,7 @@ Partial Public Class FrmH1003FT
             If CInt(txt売上単価F.Text) > CInt(txt売上単価T.Text) Then
                 With gobjCommDB
                     ' The message is displayed even when the fetch fails, in which case
-                    ' CntFP.mcntFPstrMsg keeps its earlier text.
+                    ' mcntFPstrMsg keeps its earlier text.
                     If .FncGET_MSG(16, 16) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If

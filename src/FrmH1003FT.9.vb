@@ -599,22 +599,22 @@ Partial Public Class FrmH1003FT
         '　ランク・商圏・抽出リスト・職業（その他名称）
         '----------------------------------------------------------------------------------------
         If gudt項目Data(5).mintFlag = 1 Then
-            subGetSname(gintSNAME_ランク, gdtbRank)
+            subGetSname(98, gdtbRank)
             cboランクF.DataSource = gdtbRank : cboランクF.DisplayMember = "NM"
             cboランクT.DataSource = gdtbRank : cboランクT.DisplayMember = "NM"
         End If
         If gudt項目Data(6).mintFlag = 1 Then
-            subGetSname(gintSNAME_商圏, gdtbSyoken)
+            subGetSname(88, gdtbSyoken)
             cbo商圏F.DataSource = gdtbSyoken : cbo商圏F.DisplayMember = "NM"
             cbo商圏T.DataSource = gdtbSyoken : cbo商圏T.DisplayMember = "NM"
         End If
         If gudt項目Data(7).mintFlag = 1 Then
-            subGetSname(gintSNAME_抽出リスト, gdtbLstNm)
+            subGetSname(87, gdtbLstNm)
             cbo抽出リストF.DataSource = gdtbLstNm : cbo抽出リストF.DisplayMember = "NM"
             cbo抽出リストT.DataSource = gdtbLstNm : cbo抽出リストT.DisplayMember = "NM"
         End If
         If gudt項目Data(11).mintFlag = 1 Then
-            subGetSname(gintSNAME_職業, gdtbSykgy)
+            subGetSname(99, gdtbSykgy)
             cbo職業F.DataSource = gdtbSykgy : cbo職業F.DisplayMember = "NM"
             cbo職業T.DataSource = gdtbSykgy : cbo職業T.DisplayMember = "NM"
         End If

@@ -13,12 +13,6 @@ Public Module ModH1003FT_Main
     ''' </summary>
     Public Const gintMax項目 As Integer = 70
 
-    ''' <summary>その他名称マスター MAIN（職業 99 は検索画面の mintInMasterSub と同じ値）</summary>
-    Public Const gintSNAME_ランク As Integer = 98
-    Public Const gintSNAME_商圏 As Integer = 88
-    Public Const gintSNAME_抽出リスト As Integer = 87
-    Public Const gintSNAME_職業 As Integer = 99
-
     ''' <summary>一覧画面のファンクションキー色</summary>
     Public ReadOnly gcolB表示 As Color = Color.White
     Public ReadOnly gcolF表示 As Color = Color.Blue
@@ -244,24 +238,16 @@ Public Module ModH1003FT_Main
     ''' 会社 gintIni会社 のその他名称（MAIN, SUB）の名称を返す。無ければ Nothing。
     ''' </summary>
     Public Function fncGetSName(ByVal intMain As Integer, ByVal lngSub As Long) As String
-        Dim dtb As New DataTable
-        Dim KEY_COL(0) As DataColumn
-        Dim dtr As DataRow
-
-        KEY_COL(0) = dtb.Columns.Add("CD", System.Type.GetType("System.Int64"))
-        dtb.PrimaryKey = KEY_COL
-        dtb.Columns.Add("NM", System.Type.GetType("System.String"))
         With gobjSName
-            .mintKaisya = gintIni会社
-            .mintMain = intMain
-            .fncSNAME_DataTable_Get_NM(dtb)
+            .subその他名_Clear_All()
+            .mudtSNAME(0).mintKAISYA = gintIni会社
+            .mudtSNAME(0).mintMAIN = intMain
+            .mudtSNAME(0).mlngSUB = lngSub
+            If Not .fncその他名_get() Then
+                Return Nothing
+            End If
+            Return .mudtSNAME(0).mstrNM.Trim
         End With
-
-        dtr = dtb.Rows.Find(lngSub)
-        If dtr Is Nothing Then
-            Return Nothing
-        End If
-        Return dtr("NM").ToString.Trim
     End Function
 #End Region
 

@@ -7,8 +7,6 @@ Namespace Oracle.DataAccess.Client
 
     ''' <summary>Connection string "Data Source=host:port/database;User Id=u;Password=p".</summary>
     Public Class OracleConnection
-        Implements IDisposable
-
         Public Property ConnectionString As String
         Friend mCnn As MySqlConnector.MySqlConnection
 
@@ -49,18 +47,11 @@ Namespace Oracle.DataAccess.Client
         Public Sub Close()
             If mCnn IsNot Nothing Then mCnn.Close()
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
-        End Sub
     End Class
 
     Public Class OracleParameter
         Public Property ParameterName As String
         Public Property Value As Object
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal name As String, ByVal value As Object)
             ParameterName = name
@@ -68,23 +59,10 @@ Namespace Oracle.DataAccess.Client
         End Sub
     End Class
 
-    Public Class OracleParameterCollection
-        Inherits List(Of OracleParameter)
-
-        Public Overloads Function Add(ByVal p As OracleParameter) As OracleParameter
-            MyBase.Add(p)
-            Return p
-        End Function
-
-        Public Overloads Function Add(ByVal name As String, ByVal value As Object) As OracleParameter
-            Return Add(New OracleParameter(name, value))
-        End Function
-    End Class
-
     Public Class OracleCommand
         Public Property CommandText As String
         Public Property Connection As OracleConnection
-        Public ReadOnly Property Parameters As New OracleParameterCollection
+        Public ReadOnly Property Parameters As New List(Of OracleParameter)
 
         Public Sub New()
         End Sub
@@ -115,6 +93,7 @@ Namespace Oracle.DataAccess.Client
             End Using
         End Function
 
+        ' Used by the tests to insert their rows.
         Public Function ExecuteNonQuery() As Integer
             Using cmd = fncCommand()
                 Return cmd.ExecuteNonQuery()
@@ -122,21 +101,6 @@ Namespace Oracle.DataAccess.Client
         End Function
     End Class
 
-    Public Class OracleDataAdapter
-        Private mCmd As OracleCommand
-
-        Public Sub New(ByVal cmd As OracleCommand)
-            mCmd = cmd
-        End Sub
-
-        Public Function Fill(ByVal dt As DataTable) As Integer
-            Dim n As Integer = dt.Rows.Count
-            Using r = mCmd.ExecuteReader()
-                dt.Load(r)
-            End Using
-            Return dt.Rows.Count - n
-        End Function
-    End Class
 
     ''' <summary>Reader over MySqlConnector's; numeric columns come back as Decimal, as Oracle's NUMBER does.</summary>
     Public Class OracleDataReader

@@ -46,8 +46,7 @@ Public Class ExtractTests
     ' amount urkeis (tax in), unit prices ukin (tax out) / ukins (tax in).
     Private Sub U(kyaku As Long, sDate As Integer, urkeis As Long, Optional bumon As Integer = 10, Optional hinban As String = "A001",
                   Optional denp As Integer = 1, Optional tenpo As Integer = 1, Optional ukin As Long = 0, Optional ukins As Long = 0)
-        Sql("INSERT INTO URTZM (KAISYA, KYAKU, S_DATE, TENPO, REGNO, DENP, KUBN, BUMON, HINBAN, JAN, URKEI, URKEIS, UKIN, UKINS) " &
-            "VALUES (1, :p0, :p1, :p2, 1, :p3, 1, :p4, :p5, 0, :p6, :p6, :p7, :p8)", kyaku, sDate, tenpo, denp, bumon, hinban, urkeis, ukin, ukins)
+        Uri(kyaku, sDate, urkeis, bumon, hinban, denp, tenpo, ukin, ukins)
     End Sub
 
     <Fact>

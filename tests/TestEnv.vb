@@ -86,9 +86,10 @@ Public Module TestEnv
     End Sub
 
     ''' <summary>Adds a sales line of customer kyaku.</summary>
-    Public Sub Uri(kyaku As Long, sDate As Integer, urkei As Long, Optional bumon As Integer = 1, Optional hinban As String = "A001", Optional denp As Integer = 1, Optional tenpo As Integer = 1)
+    Public Sub Uri(kyaku As Long, sDate As Integer, urkei As Long, Optional bumon As Integer = 1, Optional hinban As String = "A001", Optional denp As Integer = 1, Optional tenpo As Integer = 1,
+                   Optional ukin As Long = 0, Optional ukins As Long = 0)
         Sql("INSERT INTO URTZM (KAISYA, KYAKU, S_DATE, TENPO, REGNO, DENP, KUBN, BUMON, HINBAN, JAN, URKEI, URKEIS, UKIN, UKINS) " &
-            "VALUES (1, :p0, :p1, :p2, 1, :p3, 1, :p4, :p5, 0, :p6, :p6, 0, 0)", kyaku, sDate, tenpo, denp, bumon, hinban, urkei)
+            "VALUES (1, :p0, :p1, :p2, 1, :p3, 1, :p4, :p5, 0, :p6, :p6, :p7, :p8)", kyaku, sDate, tenpo, denp, bumon, hinban, urkei, ukin, ukins)
     End Sub
 
     ''' <summary>Shows the main window as the program starts it and lets its Shown handler run. The

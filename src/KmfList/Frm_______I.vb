@@ -1555,7 +1555,7 @@ Public Class Frm顧客抽出一覧_I
             ' equals the grid's order. SubSELECTION_Syori and subDM出力処理 pair row b of the table
             ' with grid row b.
             dtb = gDBTable.Clone()
-            ' SEL arrives as a number (1 AS SEL); the check box column paints a tick only for a Boolean.
+            ' SEL arrives as a number (1 AS SEL); under Mono the check box column paints a tick only for a Boolean.
             dtb.Columns("SEL").DataType = GetType(Boolean)
 
             ' The initial order is ZIPCD then CCD, while the postal-code button sorts by ZIPCD
