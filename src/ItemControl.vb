@@ -716,5 +716,19 @@ Public Class ItemControl
                 e.IsInputKey = True
         End Select
     End Sub
+
+    ''' <summary>
+    ''' When a box's Validating cancels a move into this control, Mono records that box, which lies in
+    ''' another control, as this control's ActiveControl. Focus given to this control then selects its
+    ''' own first box instead of failing on that box.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        Const WM_SETFOCUS As Integer = &H7
+        If m.Msg = WM_SETFOCUS AndAlso ActiveControl IsNot Nothing AndAlso Not Contains(ActiveControl) Then
+            SelectNextControl(Nothing, True, True, True, False)
+            Exit Sub
+        End If
+        MyBase.WndProc(m)
+    End Sub
 #End Region
 End Class

@@ -189,6 +189,9 @@ Partial Public Class FrmH1003FT
 
         Dim i As Integer
 
+        ' Mono raises Shown even after Load has closed the form (no database); .NET does not.
+        If Me.IsDisposed Then Exit Sub
+
 
         gcntTextBox(1) = txt郵便番号F
         gcntTextBox(2) = txt郵便番号T

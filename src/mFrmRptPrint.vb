@@ -79,14 +79,18 @@ Public Class mFrmRptPrint
         Me.Controls.Add(mctlPreview)
         Me.Controls.Add(pnl)
 
+        ' 即印 and ＰＤＦ end the dialog here. Mono ignores a Close made in Load while the list is the
+        ' active modal form, so a DialogResult ends it; disabled, the form takes no focus from the list.
         Select Case gintPrintType
             Case 1  '即印
                 mdocRpt.Print()
-                Me.Close()
             Case 3  'ＰＤＦ
                 subPDF_Write(IO.Path.Combine(gobjCommDB.mstrCSV_Write_Path, gobjCommDB.mstrCSV_Write_File_Name))
-                Me.Close()
+            Case Else
+                Exit Sub
         End Select
+        Me.Enabled = False
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub mbtn印刷_Click(sender As Object, e As EventArgs) Handles mbtn印刷.Click

@@ -203,6 +203,9 @@ Namespace WelvolorTextBox
                 End If
             End If
             MyBase.OnValidating(e)
+            ' When the move was into another user control (ItemControl), Mono records this box as that
+            ' control's active control and forgets it in its own; selecting it again sets both right.
+            If e.Cancel Then BeginInvoke(New MethodInvoker(AddressOf Me.Select))
         End Sub
 
     End Class

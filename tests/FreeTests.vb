@@ -104,6 +104,41 @@ Public Class FreeTests
            End Sub)
     End Sub
 
+    ' Tab pressed in box (the box with the focus), as the keyboard sends it: through the box's own key handling.
+    Private Shared Sub Tab(box As Control)
+        box.PreProcessMessage(Message.Create(box.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero))
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub 保有情報_範囲の誤りを直すとTabで次の行へ進む()
+        Ui(Sub()
+               Reset()
+               Sql("INSERT INTO SNAME (KAISYA, MAIN, SUB, NM) VALUES (1, 89, 1, '車')")
+               Sql("INSERT INTO SNAME (KAISYA, MAIN, SUB, NM) VALUES (1, 89, 2, 'ペット')")
+               For i = 1 To 3
+                   Kmf(i, "客" & i)
+                   Sql("INSERT INTO KMFSUB (KAISYA, CCD, MAIN, SUB, VALUE1) VALUES (1, :p0, 1, 1, :p1)", i, i * 5)
+               Next
+               Dim f = OpenMain()
+               f.rbn全対象.Checked = True
+               f.Tab選択.SelectedIndex = 1
+               Application.DoEvents()
+               Dim car = f.ItemHoyu1
+               car.FromText.Focus()
+               car.FromText.Text = "10" : Tab(car.FromText)
+               car.ToText.Text = "5" : Tab(car.ToText)
+               Assert.True(car.ToText.Focused, "the box in error keeps the focus")
+               car.ToText.Text = "10" : Tab(car.ToText)
+               Assert.True(f.ItemHoyu2.FromText.Focused, "Tab goes on to ペット")
+               Tab(f.ItemHoyu2.FromText)
+               Assert.True(f.ItemHoyu2.ToText.Focused)
+               f.CntFP.cntFkey_Down_Chk(11)
+               Assert.Equal("2", Picked())
+               f.Close()
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub 店舗と担当者_名称表示_コンボ_検索画面()
         Ui(Sub()

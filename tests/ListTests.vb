@@ -69,6 +69,15 @@ Public Class ListTests
         Next
     End Sub
 
+    ''' <summary>A mouse click on the header of the column named name, as the grid receives it.</summary>
+    Private Sub ClickHeader(l As KmfList.Frm顧客抽出一覧_I, name As String)
+        Dim rc = l.dgvBody.GetCellDisplayRectangle(l.dgvBody.Columns(name).Index, -1, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, rc.X + rc.Width \ 2, rc.Y + rc.Height \ 2, 0)
+        For Each n In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l.dgvBody, {e})
+        Next
+    End Sub
+
     ''' <summary>Answers the next save dialog with file (Nothing: cancel).</summary>
     Private Sub SaveAs(file As String)
         OnDialog(Of Form)(Sub(d)
@@ -158,6 +167,26 @@ Public Class ListTests
                                       End Sub)
                Assert.Equal("2", m.lbl抽出顧客.Text)
                Assert.Equal("1,2", String.Join(",", gdtbKMF.Rows.Cast(Of DataRow).Select(Function(r) r("CD").ToString())))
+               m.Close()
+           End Sub)
+    End Sub
+
+    ' Grid row b pairs with table row b: a header click leaves the order alone, a sort button re-orders
+    ' both, and F2 then keeps just the ticked customer.
+    <Fact>
+    Public Sub F2_AfterHeaderClickAndSortButton_KeepsOnlyTheTickedCustomer()
+        Ui(Sub()
+               Dim m = Extracted()
+               F12(m, gFrm顧客抽出一覧_I, Sub(l)
+                                          ClickHeader(l, "顧客名")
+                                          Assert.Equal("3,1,2", Cds(l))
+                                          l.rbnフリガナ順.PerformClick()
+                                          l.CntFP.cntFkey_Down_Chk(11)
+                                          ClickTick(l, 1)
+                                          l.CntFP.cntFkey_Down_Chk(2)
+                                      End Sub)
+               Assert.Equal("1", m.lbl抽出顧客.Text)
+               Assert.Equal("3", String.Join(",", gdtbKMF.Rows.Cast(Of DataRow).Select(Function(r) r("CD").ToString())))
                m.Close()
            End Sub)
     End Sub

@@ -58,10 +58,54 @@ Public Class PrintTests
         Return ""
     End Function
 
+    ' What a window manager does for the window in front: names it on the root window, where Mono's
+    ' Form.ActiveForm reads it. Zero takes the name away.
+    <Runtime.InteropServices.DllImport("libX11.so.6")> Private Shared Function XOpenDisplay(name As IntPtr) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")> Private Shared Function XDefaultRootWindow(d As IntPtr) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")> Private Shared Function XInternAtom(d As IntPtr, name As String, onlyIfExists As Boolean) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")> Private Shared Function XChangeProperty(d As IntPtr, w As IntPtr, prop As IntPtr, type As IntPtr, format As Integer, mode As Integer, ByRef data As IntPtr, n As Integer) As Integer
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")> Private Shared Function XDeleteProperty(d As IntPtr, w As IntPtr, prop As IntPtr) As Integer
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")> Private Shared Function XCloseDisplay(d As IntPtr) As Integer
+    End Function
+
+    Private Shared Sub ActiveWindow(w As IntPtr)
+        Dim d = XOpenDisplay(IntPtr.Zero)
+        Dim prop = XInternAtom(d, "_NET_ACTIVE_WINDOW", False)
+        If w = IntPtr.Zero Then
+            XDeleteProperty(d, XDefaultRootWindow(d), prop)
+        Else
+            XChangeProperty(d, XDefaultRootWindow(d), prop, New IntPtr(33), 32, 0, w, 1)  ' type WINDOW, replace
+        End If
+        XCloseDisplay(d)
+    End Sub
+
+    ' With the list the active window, as on a desktop: the report form ends by itself after printing
+    ' (one still waiting is ended here and fails the test).
     <Fact>
     Public Sub 即印_PrintsTickedCustomers()
         Dim t0 = Now.AddSeconds(-1)
-        ListRun({"即印太郎", "即印花子", "即印外次郎"}, Sub(l) l.CntFP.cntFkey_Down_Chk(5))
+        Dim waiting = False
+        ListRun({"即印太郎", "即印花子", "即印外次郎"},
+                Sub(l)
+                    ActiveWindow(l.Handle)
+                    Dim tm = OnDialog(Of mFrmRptPrint)(Sub(d)
+                                                           If d.DialogResult <> DialogResult.None Then Return
+                                                           waiting = True
+                                                           d.DialogResult = DialogResult.Cancel
+                                                       End Sub)
+                    Try
+                        l.CntFP.cntFkey_Down_Chk(5)
+                    Finally
+                        tm.Dispose()
+                        ActiveWindow(IntPtr.Zero)
+                    End Try
+                End Sub)
+        Assert.False(waiting, "the report form stayed open")
         Dim s = Printed(t0, "即印花子")
         Assert.Contains("即印太郎", s)
         Assert.DoesNotContain("即印外次郎", s)

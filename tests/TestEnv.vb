@@ -32,8 +32,9 @@ Public Module TestEnv
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
     End Sub
 
-    ''' <summary>Answers the next visible form of type T (a modal dialog) with answer, which closes it.</summary>
-    Public Sub OnDialog(Of T As Form)(answer As Action(Of T), Optional typeName As String = Nothing)
+    ''' <summary>Answers the next visible form of type T (a modal dialog) with answer, which closes it.
+    ''' Returns the timer that waits for it, to stop waiting.</summary>
+    Public Function OnDialog(Of T As Form)(answer As Action(Of T), Optional typeName As String = Nothing) As Timer
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
                                 Dim hit = Application.OpenForms.OfType(Of T)().FirstOrDefault(
@@ -44,7 +45,8 @@ Public Module TestEnv
                                 answer(hit)
                             End Sub
         tm.Start()
-    End Sub
+        Return tm
+    End Function
 
     ''' <summary>Closes the next message box (MsgBox) the program shows.</summary>
     Public Sub OnMessage()
