@@ -60,22 +60,18 @@ Public Class ListTests
         Return String.Join(",", l.dgvBody.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(CBool(r.Cells("対象").Value), "1", "0")))
     End Function
 
-    ''' <summary>A mouse click on the 対象 cell of grid row r, as the grid receives it.</summary>
-    Private Sub ClickTick(l As KmfList.Frm顧客抽出一覧_I, r As Integer)
-        Dim rc = l.dgvBody.GetCellDisplayRectangle(0, r, False)
+    ''' <summary>A mouse click on the cell of column c and grid row r (-1: the column header), as the grid receives it.</summary>
+    Private Sub ClickCell(l As KmfList.Frm顧客抽出一覧_I, c As Integer, r As Integer)
+        Dim rc = l.dgvBody.GetCellDisplayRectangle(c, r, False)
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, rc.X + rc.Width \ 2, rc.Y + rc.Height \ 2, 0)
         For Each n In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
             GetType(DataGridView).GetMethod(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l.dgvBody, {e})
         Next
     End Sub
 
-    ''' <summary>A mouse click on the header of the column named name, as the grid receives it.</summary>
-    Private Sub ClickHeader(l As KmfList.Frm顧客抽出一覧_I, name As String)
-        Dim rc = l.dgvBody.GetCellDisplayRectangle(l.dgvBody.Columns(name).Index, -1, False)
-        Dim e As New MouseEventArgs(MouseButtons.Left, 1, rc.X + rc.Width \ 2, rc.Y + rc.Height \ 2, 0)
-        For Each n In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-            GetType(DataGridView).GetMethod(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l.dgvBody, {e})
-        Next
+    ''' <summary>A mouse click on the 対象 cell of grid row r.</summary>
+    Private Sub ClickTick(l As KmfList.Frm顧客抽出一覧_I, r As Integer)
+        ClickCell(l, 0, r)
     End Sub
 
     ''' <summary>Answers the next save dialog with file (Nothing: cancel).</summary>
@@ -178,7 +174,7 @@ Public Class ListTests
         Ui(Sub()
                Dim m = Extracted()
                F12(m, gFrm顧客抽出一覧_I, Sub(l)
-                                          ClickHeader(l, "顧客名")
+                                          ClickCell(l, l.dgvBody.Columns("顧客名").Index, -1)
                                           Assert.Equal("3,1,2", Cds(l))
                                           l.rbnフリガナ順.PerformClick()
                                           l.CntFP.cntFkey_Down_Chk(11)
