@@ -265,14 +265,14 @@ Partial Public Class FrmH1003FT
 			Case 0
 
 				' Undoes a tab change the current range does not allow: mode 2 is sales only, mode
-				' 1 is customers only, and mode 3 allows both.
+				' 1 is customers only, and mode 3 allows both. Queued, so that the page follows the index.
 				If gint処理 = 2 Then
-					Tab選択.SelectedIndex = 1
+					BeginInvoke(New MethodInvoker(Sub() Tab選択.SelectedIndex = 1))
 				End If
 			Case 1
 
 				If gint処理 = 1 Then
-					Tab選択.SelectedIndex = 0
+					BeginInvoke(New MethodInvoker(Sub() Tab選択.SelectedIndex = 0))
 				End If
 
 		End Select

@@ -212,4 +212,28 @@ Public Class ExtractTests
                Assert.Equal({1L, 2L, 3L}, F11())
            End Sub)
     End Sub
+
+    ' Issue 19: a click on a tab the range does not allow leaves the allowed page on screen; 全対象 allows both.
+    <Fact>
+    Public Sub 範囲が許さないタブのクリックは許すページを残す()
+        Ui(Sub()
+               Open()
+               Dim click = Function(i As Integer) As TabPage
+                               Dim r = f.Tab選択.GetTabRect(i)
+                               GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                   Invoke(f.Tab選択, {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+                               Application.DoEvents()
+                               Return f.Tab選択.TabPages.Cast(Of TabPage).Single(Function(p) p.Visible)
+                           End Function
+               f.rbn顧客のみ.Checked = True
+               Assert.Same(f.Tab顧客選択, click(1))
+               Assert.Equal(0, f.Tab選択.SelectedIndex)
+               f.rbn売上のみ.Checked = True
+               Assert.Same(f.Tab売上選択, click(0))
+               Assert.Equal(1, f.Tab選択.SelectedIndex)
+               f.rbn全対象.Checked = True
+               Assert.Same(f.Tab売上選択, click(1))
+               Assert.Same(f.Tab顧客選択, click(0))
+           End Sub)
+    End Sub
 End Class

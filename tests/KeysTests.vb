@@ -83,7 +83,7 @@ Public Class KeysTests
     End Sub
 
     ' Issue 11: staff asked at start until chosen (with its password), Shift+F1 with a wrong password
-    ' keeps the staff, Shift+F5 settings behind the master password, F1 closes and saves.
+    ' keeps the staff, Shift+F5 settings behind the master password, the list (F12), F1 closes and saves.
     <Fact> Public Sub Staff_settings_and_close_keys()
         Ui(Sub()
                Reset()
@@ -137,6 +137,13 @@ Public Class KeysTests
                    ShiftF(f, 5)
                    Assert.True(afterF12, "settings open after F12")
 
+                   ' F11, F12 and F1 in the list (issue 20): the list keeps the staff changed to.
+                   Kmf(5, "顧客5")
+                   f.CntFP.cntFkey_Down_Chk(11)
+                   OnDialog(Of KmfList.Frm顧客抽出一覧_I)(Sub(l) l.CntFP.cntFkey_Down_Chk(1))
+                   f.CntFP.cntFkey_Down_Chk(12)
+                   Assert.Equal(1L, glngIni担当者)
+
                    ' F1 on the main window, as when the program opened the connection itself.
                    GetType(FrmH1003FT).GetField("mblnDBOpen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, True)
                    gstrIniCSV_WRITE_PATHLast = "/tmp/keys_csv"
@@ -156,6 +163,8 @@ Public Class KeysTests
                    gobjBumon = New clsBumon.mclsBumon : gobjSyohn = New clsSyohn.mclsSyohn
                    gobjHINBAN = New clsHINBAN.mclsHINBAN : gFrmMs_Get = New frmMASTER_GET.mfrmMASTER_GET
                    gFrm部門選択 = New Frm部門選択.mFrm部門選択 : gFrm顧客抽出一覧_O = New KmfList.Frm顧客抽出一覧_O
+                   ' The list F12 showed over the closed window: later tests get a new one too.
+                   gFrm顧客抽出一覧_I = New KmfList.Frm顧客抽出一覧_I
                End Try
            End Sub)
     End Sub
