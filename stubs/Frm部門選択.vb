@@ -47,16 +47,11 @@ Namespace Frm部門選択
 
         ' Reads the departments to offer into mdtbBumon (CD, NM) in code order.
         Public Sub subBumon_Get()
-            Dim cmd As New Oracle.DataAccess.Client.OracleCommand("SELECT CD, NM FROM BUMON WHERE KAISYA = :KAISYA AND CD BETWEEN :BUMON_S AND :BUMON_E AND GRP BETWEEN :GROUP_S AND :GROUP_E AND DELDATE = 0 ORDER BY CD", mcnnMate)
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":KAISYA", CInt(gobjcommDB.Xml初期設定.Xml会社)))
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":BUMON_S", mintBumon_S))
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":BUMON_E", mintBumon_E))
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":GROUP_S", mintGroup_S))
-            cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":GROUP_E", mintGroup_E))
             mdtbBumon = New DataTable
             mdtbBumon.Columns.Add("CD", GetType(Integer))
             mdtbBumon.Columns.Add("NM", GetType(String))
-            Using rd = cmd.ExecuteReader()
+            Using rd = clsMaster.mclsMaster.fncReader(mcnnMate, "SELECT CD, NM FROM BUMON WHERE KAISYA = :p0 AND CD BETWEEN :p1 AND :p2 AND GRP BETWEEN :p3 AND :p4 AND DELDATE = 0 ORDER BY CD",
+                                                      CInt(gobjcommDB.Xml初期設定.Xml会社), mintBumon_S, mintBumon_E, mintGroup_S, mintGroup_E)
                 While rd.Read()
                     mdtbBumon.Rows.Add(CInt(rd("CD")), rd("NM").ToString)
                 End While

@@ -143,25 +143,22 @@ Namespace clsCommDB
         ' intNo1 の行があれば True
         '==========================================================
         Public Function FncGET_MSG(ByVal intNo1 As Integer, ByVal intNo2 As Integer) As Boolean
-            Dim strSQL As String = "SELECT NO, MSG1, MSG2 FROM MSG WHERE NO = :NO1 OR NO = :NO2"
+            Dim strSQL As String = "SELECT NO, MSG1, MSG2 FROM MSG WHERE NO = :p0 OR NO = :p1"
             Dim blnFound As Boolean = False
             mstrMsg_1 = ""
             mstrMsg_2 = ""
             Try
-                Dim cmd As New Oracle.DataAccess.Client.OracleCommand(strSQL, mcnnMate)
-                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("NO1", intNo1))
-                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("NO2", intNo2))
-                Dim rd As Oracle.DataAccess.Client.OracleDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    If CInt(rd("NO")) = intNo1 Then
-                        mstrMsg_1 = rd("MSG1").ToString
-                        blnFound = True
-                    End If
-                    If CInt(rd("NO")) = intNo2 Then
-                        mstrMsg_2 = rd("MSG2").ToString
-                    End If
-                Loop
-                rd.Close()
+                Using rd = clsMaster.mclsMaster.fncReader(mcnnMate, strSQL, intNo1, intNo2)
+                    Do While rd.Read()
+                        If CInt(rd("NO")) = intNo1 Then
+                            mstrMsg_1 = rd("MSG1").ToString
+                            blnFound = True
+                        End If
+                        If CInt(rd("NO")) = intNo2 Then
+                            mstrMsg_2 = rd("MSG2").ToString
+                        End If
+                    Loop
+                End Using
             Catch ex As Exception
                 psbログ出力ERR("H1003FT", strSQL, ex)
                 Return False

@@ -24,14 +24,9 @@ Namespace clsDM_print
         ''' </summary>
         Public Sub SubDM_print_GO()
             mlstLabel = New List(Of String())
-            Dim cmd As New Oracle.DataAccess.Client.OracleCommand(
-                "SELECT NM, ZIPCD, ADDR1, ADDR2, ADDR3 FROM KMF WHERE KAISYA = :KAISYA AND CD = :CD AND DELDATE = 0 ORDER BY CCD DESC",
-                mobjcommdb.mcnnMate)
             For i As Integer = 0 To mintKyaku_Max - 1
-                cmd.Parameters.Clear()
-                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":KAISYA", mintKaisya))
-                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":CD", mlngKyaku(i)))
-                Using rd = cmd.ExecuteReader()
+                Using rd = clsMaster.mclsMaster.fncReader(mobjcommdb.mcnnMate,
+                    "SELECT NM, ZIPCD, ADDR1, ADDR2, ADDR3 FROM KMF WHERE KAISYA = :p0 AND CD = :p1 AND DELDATE = 0 ORDER BY CCD DESC", mintKaisya, mlngKyaku(i))
                     If rd.Read() Then
                         mlstLabel.Add({rd("ZIPCD").ToString, rd("ADDR1").ToString, rd("ADDR2").ToString,
                                        rd("ADDR3").ToString, rd("NM").ToString})

@@ -6,13 +6,17 @@ Namespace clsMaster
         Public mcnnMate As Oracle.DataAccess.Client.OracleConnection
         Public mobjcommDB As clsCommDB.mclsCommDB
 
-        ' Runs strSQL with the values of :p0, :p1, ... and returns its reader.
-        Protected Function fncReader(ByVal strSQL As String, ByVal ParamArray objValue() As Object) As Oracle.DataAccess.Client.OracleDataReader
-            Dim cmd As New Oracle.DataAccess.Client.OracleCommand(strSQL, mcnnMate)
+        ' Runs strSQL on cnn with the values of :p0, :p1, ... and returns its reader.
+        Friend Shared Function fncReader(ByVal cnn As Oracle.DataAccess.Client.OracleConnection, ByVal strSQL As String, ByVal ParamArray objValue() As Object) As Oracle.DataAccess.Client.OracleDataReader
+            Dim cmd As New Oracle.DataAccess.Client.OracleCommand(strSQL, cnn)
             For i As Integer = 0 To objValue.Length - 1
                 cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter(":p" & i, objValue(i)))
             Next
             Return cmd.ExecuteReader()
+        End Function
+
+        Protected Function fncReader(ByVal strSQL As String, ByVal ParamArray objValue() As Object) As Oracle.DataAccess.Client.OracleDataReader
+            Return fncReader(mcnnMate, strSQL, objValue)
         End Function
 
         ' Adds the rows (code, name) of strSQL to dtb (columns CD, NM) in code order.
