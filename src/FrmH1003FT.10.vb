@@ -220,6 +220,7 @@ Partial Public Class FrmH1003FT
             Case 17
                 With New FrmH1003FT_設定
                     .ShowDialog()
+                    .Dispose()
                 End With
                 CntFP.cntsubFP_Disp(1)
             Case Else
@@ -248,6 +249,7 @@ Partial Public Class FrmH1003FT
 
         ' Item mode 900 opens the calendar instead of a master list.
         If intHomeMode = 900 Then
+            MASTEROUT.Dispose()
             Call subCalender_Syori()
             Exit Sub
         End If
@@ -460,6 +462,7 @@ Partial Public Class FrmH1003FT
                     subFkey_Function() '担当者表示ファンクションキー表示
                 End If
             End If
+            .Dispose()
             MASTEROUT = Nothing
         End With
     End Sub

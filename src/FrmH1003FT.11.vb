@@ -1018,6 +1018,10 @@ Partial Public Class FrmH1003FT
 
                             Me.lbl売上商品.Visible = True
                             Me.txt売上商品F.Visible = True
+                            If .mintToTxtFlag = 1 Then
+                                Me.lbl売上商品から.Visible = True
+                                Me.txt売上商品T.Visible = True
+                            End If
                             ' lbl売上商品F is shown whatever mintNoteFlag is. Only lbl売上商品T depends on
                             ' the check below.
                             Me.lbl売上商品F.Visible = True

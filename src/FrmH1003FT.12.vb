@@ -73,7 +73,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(13).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(13).mintPosX + 277   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt入会日付F.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt入会日付F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt入会日付F.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -85,7 +85,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(13).mintPosY + 21   '縦位置
                 objMcal.Left = gudt項目Data(13).mintPosX + 445   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt入会日付T.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt入会日付T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt入会日付T.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -97,7 +97,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(14).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(14).mintPosX + 277   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt集計期間F.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt集計期間F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt集計期間F.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -109,7 +109,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(14).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(14).mintPosX + 445   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt集計期間T.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt集計期間T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt集計期間T.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -121,7 +121,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(15).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(15).mintPosX + 277   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt最終来店日F.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt最終来店日F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt最終来店日F.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -133,7 +133,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(15).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(15).mintPosX + 445   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt最終来店日T.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt最終来店日T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt最終来店日T.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -145,7 +145,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(23).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(23).mintPosX + 277   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt売上日付F.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt売上日付F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt売上日付F.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -157,7 +157,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(23).mintPosY + 21       '縦位置
                 objMcal.Left = gudt項目Data(23).mintPosX + 445   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt売上日付T.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt売上日付T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt売上日付T.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -170,7 +170,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(29).mintPosY + 21     '縦位置
                 objMcal.Left = gudt項目Data(29).mintPosX + 277   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt有効日付F.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt有効日付F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt有効日付F.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -182,7 +182,7 @@ Partial Public Class FrmH1003FT
                 objMcal.Top = gudt項目Data(29).mintPosY + 21     '縦位置
                 objMcal.Left = gudt項目Data(29).mintPosX + 445   '横位置
                 '共通カレンダーの初期表示年月日
-                If IsDate(Format(CInt(Replace(txt有効日付T.Text, "/", "")), "0000/00/00")) = True Then
+                If IsDate(Format(Val(Replace(txt有効日付T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt有効日付T.Text, "/", "")), "0000/00/00")
                 Else
                     objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
@@ -221,12 +221,17 @@ Partial Public Class FrmH1003FT
                     SelectNextControl(txt最終来店日F, True, True, True, True)
                 Case Is = 30
                     SelectNextControl(txt最終来店日T, True, True, True, True)
+                Case Is = 45
+                    SelectNextControl(txt売上日付F, True, True, True, True)
+                Case Is = 46
+                    SelectNextControl(txt売上日付T, True, True, True, True)
                 Case Is = 57
                     SelectNextControl(txt有効日付F, True, True, True, True)
                 Case Is = 58
                     SelectNextControl(txt有効日付T, True, True, True, True)
             End Select
         End If
+        objMcal.Dispose()
         objMcal = Nothing
         Me.Refresh()
 

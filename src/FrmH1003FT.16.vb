@@ -158,9 +158,8 @@ Partial Public Class FrmH1003FT
                     gblnERR_On = True
                 End If
 
-                ' CInt needs purely numeric text once hyphens are removed. It raises on anything
-                ' else.
-                mintZip_CD = CInt(Replace(txt郵便番号T.Text, "-", ""))
+                ' As in the start field, Val reads text that is not numeric as 0.
+                mintZip_CD = Val(Replace(txt郵便番号T.Text, "-", ""))
 
                 '//郵便名称の再設定
                 lbl郵便番号T.Text = fncZipcd_Nm_Get(mintZip_CD)
@@ -361,7 +360,7 @@ Partial Public Class FrmH1003FT
                     gblnERR_On = True
                 End If
                 '//大小ﾁｪｯｸ
-                If CInt(Replace(txt集計期間F.Text, "/", "")) > CInt(Replace(txt集計期間T.Text, "/", "")) Then
+                If Val(Replace(txt集計期間F.Text, "/", "")) > Val(Replace(txt集計期間T.Text, "/", "")) Then
                     If gobjCommDB.FncGET_MSG(16, 16) = True Then '16：開始＜終了です。
                         CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
                     End If

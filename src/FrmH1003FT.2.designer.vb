@@ -282,7 +282,7 @@ Partial Class FrmH1003FT
         Me.txt顧客T.BackColor = System.Drawing.SystemColors.Window
         Me.txt顧客T.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt顧客T.Location = New System.Drawing.Point(820, 448)
-        Me.txt顧客T.MaxLength = 1
+        Me.txt顧客T.MaxLength = 13
         Me.txt顧客T.Name = "txt顧客T"
         Me.txt顧客T.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
         Me.txt顧客T.NnsDecimal = 0
@@ -311,7 +311,7 @@ Partial Class FrmH1003FT
         Me.txt顧客F.BackColor = System.Drawing.SystemColors.Window
         Me.txt顧客F.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt顧客F.Location = New System.Drawing.Point(652, 448)
-        Me.txt顧客F.MaxLength = 1
+        Me.txt顧客F.MaxLength = 13
         Me.txt顧客F.Name = "txt顧客F"
         Me.txt顧客F.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
         Me.txt顧客F.NnsDecimal = 0

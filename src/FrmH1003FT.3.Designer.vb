@@ -56,6 +56,7 @@ Partial Class FrmH1003FT
         Me.cbo入会日付T.TabIndex = 164
         Me.cbo入会日付T.TabStop = False
         Me.cbo入会日付T.Tag = "26"
+        Me.cbo入会日付T.Visible = False
         '
         'cbo入会日付F
         '

@@ -243,9 +243,8 @@ Partial Public Class FrmH1003FT
             strValue = txt売上品番F.Text
             lbl売上品番F.Text = fncHINBAN_Nm_Get(strValue)
 
-            ' The item range copies From to To whenever the copy flag is set. It does not depend
-            ' on gblnFromTo.
-            If gudt項目Data(32).mintCopyFlag = 1 Then
+            ' gblnFromTo is armed only by Enter in the KeyDown handler, when the copy flag is set.
+            If gblnFromTo = True Then
                 txt売上品番T.Text = txt売上品番F.Text
                 lbl売上品番T.Text = lbl売上品番F.Text
             End If

@@ -250,7 +250,7 @@ Partial Public Class FrmH1003FT
 
     Public Function fncSQL_EXEC(ByVal strPROGID As String, ByVal strSQL As String) As Boolean
 
-        Dim rdOraReader As Oracle.DataAccess.Client.OracleDataReader
+        Dim rdOraReader As Oracle.DataAccess.Client.OracleDataReader = Nothing
 
         ' The function returns True only when the query ran and its rows were loaded. Any
         ' exception is logged with the SQL and returns False.
@@ -270,6 +270,7 @@ Partial Public Class FrmH1003FT
 
             fncSQL_EXEC = True
         Catch ex As Exception
+            If rdOraReader IsNot Nothing Then rdOraReader.Close()
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
 

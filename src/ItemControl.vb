@@ -96,6 +96,8 @@ Public Class ItemControl
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub init()
+        ' Shown again here, as a reload may follow a line that hid it below.
+        Me.Visible = True
         With ItemInfo
             If .mintFlag = 1 Then
                 '選択タイプ(From-To)
@@ -655,9 +657,10 @@ Public Class ItemControl
                     gblnERR_On = True
                 End With
             Else
-                ' A passing range clears any earlier footer message.
+                ' A passing range clears any earlier footer message, and the error flag stays only
+                ' for an empty To filled in above.
                 ShowFooterMessage(String.Empty)
-                gblnERR_On = False
+                gblnERR_On = e.Cancel
             End If
         End If
         gblnChk_Cancel = txtTo.NnsErrValue

@@ -251,10 +251,11 @@ Partial Public Class FrmH1003FT
         gcntTextBox(65) = txt発行店舗
         gcntTextBox(66) = txt発行店舗
 
-        ' Slots that were not assigned, such as 33 to 44, stay Nothing and are skipped.
+        ' Slots that were not assigned, such as 33 to 44, stay Nothing and are skipped. A box held
+        ' by two slots (txt発行店舗 in 65 and 66) gets its handlers once, at its first slot.
         For i = 1 To gintMax項目
 
-            If gcntTextBox(i) IsNot Nothing Then
+            If gcntTextBox(i) IsNot Nothing AndAlso Array.IndexOf(gcntTextBox, gcntTextBox(i)) = i Then
 
                 AddHandler gcntTextBox(i).Leave, AddressOf subTextBox_Leave
                 AddHandler gcntTextBox(i).GotFocus, AddressOf subTextBox_GotFocus

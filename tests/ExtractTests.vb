@@ -9,14 +9,18 @@ Public Class ExtractTests
     Private f As FrmH1003FT
     Private ReadOnly mstrXml As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INI", "H1003FT_顧客抽出.xml")
 
-    ' Empties the tables, writes the settings file and shows the main window.
-    Private Sub Open()
+    ' Empties the tables, writes the settings file (with more: "row,field,value" each) and shows the main window.
+    Private Sub Open(ParamArray more() As String)
         Reset()
         If Not IO.File.Exists(mstrXml) Then OpenMain().Close()
         Dim sjis = Text.Encoding.GetEncoding("shift_jis")
         Dim s = IO.File.ReadAllText(mstrXml, sjis)
         s = Text.RegularExpressions.Regex.Replace(s, "(<Xml売上部門>[^,]*,[^,]*,)0001", "${1}0010")
         s = Text.RegularExpressions.Regex.Replace(s, "(<Xml発行店舗>[^,]*,[^,]*,)0000", "${1}0001")
+        For Each m In more
+            Dim v = m.Split(","c)
+            s = Text.RegularExpressions.Regex.Replace(s, "(<Xml" & v(0) & ">(?:[^,]*,){" & v(1) & "})[^,]*", "${1}" & v(2))
+        Next
         IO.File.WriteAllText(mstrXml, s, sjis)
         f = OpenMain()
     End Sub
@@ -210,6 +214,27 @@ Public Class ExtractTests
                Assert.Equal({"0", "99999"}, {f.txt地区F.Text, f.txt地区T.Text})
                Assert.False(f.CntFP.mcntFPintF_FUNC(12))
                Assert.Equal({1L, 2L, 3L}, F11())
+           End Sub)
+    End Sub
+
+    ' Issue 25: a site's settings with 売上商品's To box on, 売上品番 copied From→To and 集計期間 on.
+    <Fact>
+    Public Sub 画面定義_売上商品のTo欄_品番はEnterでだけ写す_集計期間の文字()
+        Ui(Sub()
+               Open("売上商品,12,000000001", "売上品番,16,00000001", "集計期間,2,0001")
+               ' 集計期間 from holds pasted text: leaving its To box compares as 0 and shows no message.
+               f.txt集計期間F.Text = "abc"
+               FreeTests.Type(f.txt集計期間T, "20261231")
+               Assert.Equal("", f.CntFP.mcntFPstrMsg)
+               f.rbn全対象.Checked = True
+               f.Tab選択.SelectedIndex = 1
+               Application.DoEvents()
+               Assert.True(f.txt売上商品T.Visible)
+               Assert.True(f.lbl売上商品から.Visible)
+               ' From left without Enter: the To already typed stays.
+               f.txt売上品番T.Text = "B999"
+               FreeTests.Type(f.txt売上品番F, "A001")
+               Assert.Equal("B999", f.txt売上品番T.Text)
            End Sub)
     End Sub
 

@@ -6,14 +6,14 @@ Public Class FreeTests
     ' Types v into box and leaves it: the box's LostFocus runs. (Raised directly: under Xvfb without a window
     ' manager, X focus no longer follows Focus() once an earlier form's modal dialog has closed.) Entering the
     ' box ran the previous box's LostFocus, which leaves gblnChk_Cancel at that box's NnsErrValue (False).
-    Private Shared Sub Type(box As Control, v As String)
+    Friend Shared Sub Type(box As Control, v As String)
         gblnChk_Cancel = False
         box.Text = v
         Raise(box, "OnLostFocus")
     End Sub
 
     ' Calls a control's protected On... event raiser (double-click, key down, list pick).
-    Private Shared Sub Raise(c As Control, what As String, Optional e As EventArgs = Nothing)
+    Friend Shared Sub Raise(c As Control, what As String, Optional e As EventArgs = Nothing)
         e = If(e, EventArgs.Empty)
         c.GetType().GetMethod(what, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
                               {e.GetType()}, Nothing).Invoke(c, {e})
@@ -242,6 +242,16 @@ Public Class FreeTests
                OnDialog(Of FrmMCalendar.mFrmMCalendar)(Sub(d) d.btnCancel.PerformClick())
                Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Home))
                Assert.Equal(before, f.txt入会日付T.Text)
+               ' Issue 25: text that is no date (pasted) opens the calendar on the start date.
+               f.ActiveControl = f.txt入会日付T
+               f.txt入会日付T.Text = "abc"
+               Dim shown As Date
+               OnDialog(Of FrmMCalendar.mFrmMCalendar)(Sub(d)
+                                                           shown = d.mclMCalender1.SelectionEnd
+                                                           d.btnCancel.PerformClick()
+                                                       End Sub)
+               Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Home))
+               Assert.Equal(Format(gintSTART_Date, "0000/00/00"), shown.ToString("yyyy/MM/dd"))
                f.Close()
            End Sub)
     End Sub

@@ -187,6 +187,54 @@ Public Class ListTests
            End Sub)
     End Sub
 
+    ' Issue 25: a click on the 対象 header sorts the grid alone; a highlighted row still adds its own customer.
+    <Fact>
+    Public Sub F2_AfterTickHeaderSort_AddsTheHighlightedCustomer()
+        Ui(Sub()
+               Dim m = Extracted()
+               Dim first As String = Nothing
+               F12(m, gFrm顧客抽出一覧_I, Sub(l)
+                                          l.CntFP.cntFkey_Down_Chk(11)
+                                          ClickTick(l, 0)
+                                          ClickCell(l, 0, -1)
+                                          Assert.EndsWith(",3", Cds(l))
+                                          first = Cds(l).Split(","c)(0)
+                                          ClickCell(l, l.dgvBody.Columns("顧客名").Index, 0)
+                                          l.CntFP.cntFkey_Down_Chk(2)
+                                      End Sub)
+               Assert.Equal(String.Join(",", {CLng(first), 3L}.OrderBy(Function(x) x)),
+                            String.Join(",", gdtbKMF.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("CD"))).OrderBy(Function(x) x)))
+               m.Close()
+           End Sub)
+    End Sub
+
+    ' Issue 25: customers gone from KMF since F11 give an empty list; without the column file the list
+    ' shows message 90 and closes.
+    <Fact>
+    Public Sub F12_NoCustomerLeftOrNoColumnFile()
+        Dim xml = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INI", "H1003FT_抽出項目.xml")
+        Ui(Sub()
+               Dim m = Extracted()
+               Kmf(4, "D")
+               Sql("DELETE FROM KMF WHERE CD < 4")
+               F12(m, gFrm顧客抽出一覧_I, Sub(l) Assert.Equal("0", l.lbl抽出.Text))
+               IO.File.Move(xml, xml & ".bak")
+               Try
+                   m.CntFP.cntFkey_Down_Chk(11)
+                   ' As at a start without the file: no column read yet.
+                   ReDim mudt項目情報(76)
+                   OnMessage()
+                   m.CntFP.cntFkey_Down_Chk(12)
+                   Assert.False(gFrm顧客抽出一覧_I.Visible)
+               Finally
+                   IO.File.Move(xml & ".bak", xml)
+                   ' Under Mono a form that Load closed raises no Shown again: the next test gets a new list.
+                   gFrm顧客抽出一覧_I = New KmfList.Frm顧客抽出一覧_I
+               End Try
+               m.Close()
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub F1_LeavesTheMainListAsItWasAndExtractingAgainWorks()
         Ui(Sub()

@@ -85,13 +85,13 @@ Public Class FrmCsvForMail
                         'Err件数++
                         cntErr += 1
 
-                    ElseIf dbRow("SKUBN1") IsNot Nothing AndAlso CInt(dbRow("SKUBN1")) = 2 Then
+                    ElseIf Not IsDBNull(dbRow("SKUBN1")) AndAlso CInt(dbRow("SKUBN1")) = 2 Then
 
                         'メルマガ拒否は無効データ件数++(レコードは作成しない)
                         'Err件数++
                         cntErr += 1
 
-                    ElseIf dbRow("YUKODATE") Is Nothing Or CInt(dbRow("YUKODATE")) < intToday Then
+                    ElseIf IsDBNull(dbRow("YUKODATE")) OrElse CInt(dbRow("YUKODATE")) < intToday Then
 
                         '有効日が無効の場合は無効データ件数++(レコードは作成しない)
                         'Err件数++

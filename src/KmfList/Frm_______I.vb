@@ -174,11 +174,14 @@ Public Class Frm顧客抽出一覧_I
     Public mFkey(24) As Boolean '### 20220205 追加
 
     Private blnShownFlag As Boolean = False
+    ''' <summary>Set when Load closes the form because the column file cannot be read.</summary>
+    Private blnLoadClose As Boolean = False
 
     Private Sub mFrm顧客抽出一覧_I_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         gDBTable.Dispose()
     End Sub
     Private Sub mFrm顧客抽出一覧_I_Load(sender As Object, e As EventArgs) Handles Me.Load
+        blnLoadClose = False
 
         '版数取得
         gstrVER = "Ver " & Me.ProductVersion
@@ -408,6 +411,9 @@ Public Class Frm顧客抽出一覧_I
     Private Sub mFrm顧客抽出一覧_I_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Dim strSQL As String = Nothing
 
+        ' Mono raises Shown even after Load has closed the form; .NET does not.
+        If blnLoadClose Then Exit Sub
+
         lblTITLE.Text = gHeaderTitle
 
         blnShownFlag = True
@@ -536,7 +542,7 @@ Public Class Frm顧客抽出一覧_I
                 gPrintDBTable = New DataTable
                 frmPrnPrv.ShowDialog()
                 gPrintDBTable = Nothing
-                frmPrnPrv = Nothing
+                frmPrnPrv.Dispose()
 
             Case 6  '印字
                 SubSELECTION_Syori()
@@ -544,7 +550,7 @@ Public Class Frm顧客抽出一覧_I
                 gPrintDBTable = New DataTable
                 frmPrnPrv.ShowDialog()
                 gPrintDBTable = Nothing
-                frmPrnPrv = Nothing
+                frmPrnPrv.Dispose()
 
             Case 7  'ＰＤＦ
                 SubSELECTION_Syori()
@@ -556,7 +562,7 @@ Public Class Frm顧客抽出一覧_I
                     gintPrintType = 3
                     frmPrnPrv.ShowDialog()
                     gPrintDBTable = Nothing
-                    frmPrnPrv = Nothing
+                    frmPrnPrv.Dispose()
                 End If
             Case 8  'ＣＳＶ
                 SubSELECTION_Syori()
@@ -637,7 +643,8 @@ Public Class Frm顧客抽出一覧_I
         a = 0
 
         For b = 0 To gDBTable.Rows.Count - 1
-            r = gDBTable.Rows(b)
+            ' Grid row b shows the table row bound to it, which a header sort moves.
+            r = CType(dgvBody.Rows(b).DataBoundItem, DataRowView).Row
             ' Highlighted rows are added to the selection. A row is never unchecked here, and rows
             ' that are not highlighted keep their SEL value.
             If dgvBody.Rows(b).Selected = True Then
@@ -1114,7 +1121,7 @@ Public Class Frm顧客抽出一覧_I
         subPDFFile_Out = intRTN
     End Function
     Private Sub subXml_抽出項目定義_Read()
-        Dim streamReader As StreamReader
+        Dim streamReader As StreamReader = Nothing
 
         With gobjCommDB
             ' With gintSYS_TYPE = 1, the definition file in the system directory is preferred and
@@ -1131,9 +1138,9 @@ Public Class Frm顧客抽出一覧_I
             End If
         End With
 
-        ' The definition file is read as Shift_JIS.
-        streamReader = New StreamReader(mstrXml項目定義_File, Shift_JIS)
         Try
+            ' The definition file is read as Shift_JIS. A missing file fails here, inside the Try.
+            streamReader = New StreamReader(mstrXml項目定義_File, Shift_JIS)
             mXml項目定義 = serializer.Deserialize(streamReader)
             streamReader.Close()
             subXml_to_項目Data()
@@ -1145,7 +1152,8 @@ Public Class Frm顧客抽出一覧_I
                     MsgBox(.mstrMsg_1)
                 End If
             End With
-            streamReader.Close()
+            If streamReader IsNot Nothing Then streamReader.Close()
+            blnLoadClose = True
             Me.Close()
         End Try
     End Sub
@@ -1552,8 +1560,8 @@ Public Class Frm顧客抽出一覧_I
             gDBTable.Columns("KSUU").ReadOnly = False
 
             ' Rows are copied in view order into a clone so that the table's physical row order
-            ' equals the grid's order. SubSELECTION_Syori and subDM出力処理 pair row b of the table
-            ' with grid row b.
+            ' equals the grid's order. A click on the 対象 header re-orders the grid alone, so
+            ' SubSELECTION_Syori reads the row bound to each grid row.
             dtb = gDBTable.Clone()
             ' SEL arrives as a number (1 AS SEL); under Mono the check box column paints a tick only for a Boolean.
             dtb.Columns("SEL").DataType = GetType(Boolean)
@@ -1593,7 +1601,8 @@ Public Class Frm顧客抽出一覧_I
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
 
-            Return True
+            ' None of the customers may still be in KMF: an empty grid has no row to select.
+            Return b > 0
         Else
             Return False
         End If
