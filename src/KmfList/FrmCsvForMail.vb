@@ -45,8 +45,8 @@ Public Class FrmCsvForMail
         'メール用CSVファイル名
         '   (別の関数でファイルの存在チェックしているので、ここでのチェックは省略)
         Dim strUpper As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(strFile), System.IO.Path.GetFileName(strFile).ToUpper)
-        Dim csvFileLato As String = CStr(strUpper).Replace(".CSV", "_ﾗﾄｶｰﾚ.csv")         'Latorre
-        Dim csvFileSalire As String = CStr(strUpper).Replace(".CSV", "_サリア.csv")     'Saliore
+        Dim csvFileLato As String = strUpper.Replace(".CSV", "_ﾗﾄｶｰﾚ.csv")         'Latorre
+        Dim csvFileSalire As String = strUpper.Replace(".CSV", "_サリア.csv")     'Saliore
 
         Dim csvRecord As New System.Text.StringBuilder()
         Dim csvBland As Integer

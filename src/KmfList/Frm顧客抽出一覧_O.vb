@@ -19,7 +19,7 @@ Public Class Frm顧客抽出一覧_O
 
         mKmfUrikeis = New Hashtable
         For intI = 0 To mintKMF_Max - 1
-            mKmfUrikeis(CLng(mlngKMF(intI))) = New KsuuUrkeis()
+            mKmfUrikeis(mlngKMF(intI)) = New KsuuUrkeis()
         Next intI
 
         MyBase.OnShown(e)
