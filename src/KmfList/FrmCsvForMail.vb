@@ -58,8 +58,6 @@ Public Class FrmCsvForMail
 
         Dim intToday As Integer = CInt(Today.ToString("yyyyMMdd"))
 
-        Dim IoType As String = ""
-
         '対象ファイルが存在した場合、削除してから作り直し
         If System.IO.File.Exists(csvFileLato) Then
             System.IO.File.Delete(csvFileLato)

@@ -521,7 +521,6 @@ Public Class Frm顧客抽出一覧_I
             Case 3 '表示
                 'Public変数代入　＜抽出内容を初期化＞
 
-                gDBTable = Nothing
                 gDBTable = New DataTable()
 
                 Dim strSQL As String = ""
@@ -733,7 +732,6 @@ Public Class Frm顧客抽出一覧_I
         gobjCommDB.mstrCSV_Write_Filter = "CSVファイル(*.csv)|*.CSV"
         gobjCommDB.mstrCSV_Write_Filter_Chk = ".CSV"
         gobjCommDB.pfcCSV_Write_Main()
-        Dim strPATH As String = gobjCommDB.mstrCSV_Write_File_Name
         Dim intRTN As Integer = gobjCommDB.mintCSV_Write_Status
 
         Select Case intRTN
@@ -814,7 +812,6 @@ Public Class Frm顧客抽出一覧_I
 
         Dim dtrTemp As DataRow
         Dim strP As String
-        Dim intZI As Integer = gDBTable.Columns.Count
         Dim intCounter As Integer = 0
 
         CntFP.mcntFPintPbar(0) = gDBTable.Rows.Count
@@ -1083,7 +1080,6 @@ Public Class Frm顧客抽出一覧_I
         gobjCommDB.mstrCSV_Write_Filter = "PDFファイル(*.pdf)|*.PDF"
         gobjCommDB.mstrCSV_Write_Filter_Chk = ".PDF"
         gobjCommDB.pfcCSV_Write_Main()
-        Dim strPATH As String = gobjCommDB.mstrCSV_Write_File_Name
         Dim intRTN As Integer = gobjCommDB.mintCSV_Write_Status
 
         Select Case intRTN
@@ -1500,7 +1496,6 @@ Public Class Frm顧客抽出一覧_I
 
     End Sub
     Private Function fcGet_Exec(strSQL As String) As Boolean
-        Dim a As Boolean
         Dim b As Decimal
         b = 0
 
@@ -1514,7 +1509,6 @@ Public Class Frm顧客抽出一覧_I
         Dim iView As DataView
         iView = gDBTable.DefaultView
 
-        a = False
         Me.Refresh()
 
         gDBTable.Clear()
@@ -1657,7 +1651,6 @@ Public Class Frm顧客抽出一覧_I
     ''' gintIni会社.
     ''' </summary>
     Private Function subMakeSQL() As String
-        Dim strSQL As String = ""
         Dim strSELECT As String = ""
 
         '２０１３．０２．１４追加
@@ -1665,12 +1658,10 @@ Public Class Frm顧客抽出一覧_I
         'ハッシュテーブルの顧客No.をログインごとに取り出す<SELECT句のWHERE句>
 
         Dim newALValue As Long
-        Dim first As Boolean
         Dim count As Integer
         Dim kugiri As Boolean
         Dim heap As ArrayList
 
-        first = True
         kugiri = True
         heap = New ArrayList(mKmfUrikeis.Keys)
 
@@ -1801,7 +1792,6 @@ Public Class Frm顧客抽出一覧_I
         '---------------------------------------
 
         strSELECT = strSELECT & "  AND ( " & new検索条件1 & " ) "
-        first = True
 
         'Ｙテーブルの最後にグルーピング
         strSELECT = strSELECT & "   GROUP BY Y.KAISYA, Y.CD" & vbCrLf & _
@@ -1860,9 +1850,7 @@ Public Class Frm顧客抽出一覧_I
 
         ' The ORDER BY added when item 1 is enabled does not decide the displayed order;
         ' fcGet_Exec re-sorts the rows by ZIPCD, CCD.
-        strSQL = strSELECT
-
-        subMakeSQL = strSQL
+        subMakeSQL = strSELECT
 
     End Function
 
@@ -1966,7 +1954,6 @@ Public Class Frm顧客抽出一覧_I
 
     Private Sub rbn郵便番号順_CheckedChanged(sender As Object, e As EventArgs) Handles rbn郵便番号順.CheckedChanged
 
-        Dim clsColumn As New DataGridViewColumn
         Dim dtbTemp As DataTable
         Dim strSORT As String
         Dim iView As DataView
