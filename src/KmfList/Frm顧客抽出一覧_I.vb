@@ -553,10 +553,10 @@ Public Class Frm顧客抽出一覧_I
 
             Case 7  'ＰＤＦ
                 SubSELECTION_Syori()
-                Dim blnRC As Integer
-                blnRC = subPDFFile_Out()
+                Dim intRC As Integer
+                intRC = subPDFFile_Out()
                 '成功した場合
-                If blnRC = 0 Then
+                If intRC = 0 Then
                     gPrintDBTable = New DataTable
                     gintPrintType = 3
                     frmPrnPrv.ShowDialog()
@@ -783,15 +783,15 @@ Public Class Frm顧客抽出一覧_I
     Private Function fncCSV_Write_Title() As Boolean
         Dim intI As Integer
         Dim strP As String = Nothing
-        Dim blnKanji As Boolean = True
+        Dim blnFirst As Boolean = True
 
         ' The title starts with 履歴番号, matching the CCD written first on every data line.
         strP = strP & "履歴番号,"
 
         For intI = 0 To UBound(mudt項目情報)
             If mudt項目情報(intI).blnFlag Then
-                If blnKanji Then
-                    blnKanji = False
+                If blnFirst Then
+                    blnFirst = False
                 Else
                     strP = strP & ","
                 End If
