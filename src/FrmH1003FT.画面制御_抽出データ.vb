@@ -31,7 +31,6 @@ Partial Public Class FrmH1003FT
 	Private Sub subCommand_処理()
 
 		'--- 呼び出し機能 C:000 ビット --->
-		Dim intI As Integer
 
 		With gudtラジオボックス項目Data(2)
 			Select Case .mintFlag
@@ -731,7 +730,6 @@ Partial Public Class FrmH1003FT
 	Private Sub Sub前回抽出取消()
 
 		Dim intI As Integer
-		Dim intRow As Integer
 		Dim drssr As DataRow
 		Dim intIsNmew As Integer
 
@@ -739,7 +737,6 @@ Partial Public Class FrmH1003FT
 		gFkey(6) = False
 		subFkey_Function()
 
-		intRow = gdtbKMF.Rows.Count
 		' Walks backwards because RemoveAt shifts later rows down. A forward loop would skip the
 		' row after each removal.
 		For intI = gdtbKMF.Rows.Count - 1 To 0 Step -1

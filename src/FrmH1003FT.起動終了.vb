@@ -42,8 +42,6 @@ Partial Public Class FrmH1003FT
 
     Private Sub mFrmH1003FT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim cdc(0) As DataColumn
-
         gstrVER = "Ver " + Me.ProductVersion
 
         ControlBox = False
