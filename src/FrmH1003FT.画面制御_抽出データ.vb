@@ -303,10 +303,8 @@ Partial Public Class FrmH1003FT
 			backBrush2 = Brushes.White
 		End If
 
-		Dim bounds As Drawing.Rectangle = e.Bounds
-
 		'strTitleの矩形
-		Dim titleBounds As New Drawing.Rectangle(bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
+		Dim titleBounds As New Drawing.Rectangle(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
 
 		'文字列描画の設定
 		Dim format1 As New Drawing.StringFormat()

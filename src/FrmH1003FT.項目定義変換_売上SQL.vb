@@ -94,11 +94,9 @@ Partial Public Class FrmH1003FT
                 txtポイントF.Text = Format(gudt項目Data(28).mlngInitFrom, "#0") : gblnERR_On = True
             End If
             '全ての数値項目に対し、有効桁数を表示(フォーマット)する必要あり
-            Dim lngM As Integer
             ' The round trip drops leading zeros, so "007" becomes "7". Text outside the Integer
             ' range throws.
-            lngM = CInt(txtポイントF.Text)
-            txtポイントF.Text = Format(lngM, "#0")
+            txtポイントF.Text = Format(CInt(txtポイントF.Text), "#0")
         End If
         gblnFromTo = False '変換なし
         ' An error in the From box is carried in gblnChk_Cancel, so the To box's LostFocus skips
@@ -115,9 +113,7 @@ Partial Public Class FrmH1003FT
                 txtポイントT.Text = Format(gudt項目Data(28).mlngInitTo, "#0") : txtポイントT.Focus() : gblnERR_On = True
             End If
             '全ての数値項目に対し、有効桁数を表示(フォーマット)する必要あり
-            Dim lngM As Integer
-            lngM = CInt(txtポイントT.Text)
-            txtポイントT.Text = Format(lngM, "#0")
+            txtポイントT.Text = Format(CInt(txtポイントT.Text), "#0")
             '  範囲の大小チェック
             If CInt(txtポイントF.Text) > CInt(txtポイントT.Text) Then
                 ' A reversed range is reported but left as entered, and focus goes back to the To
