@@ -539,8 +539,8 @@ Partial Public Class FrmH1003FT
 
 				' Text is converted to Long implicitly. Empty or non-numeric text throws
 				' InvalidCastException here.
-				FROM_kana = CType(itemCtl.FromText, TextBox).Text
-				TO_kana = CType(itemCtl.ToText, TextBox).Text
+				FROM_kana = itemCtl.FromText.Text
+				TO_kana = itemCtl.ToText.Text
 
 				' Bounds left at their initial values mean the item is unused, so no condition is
 				' added.
