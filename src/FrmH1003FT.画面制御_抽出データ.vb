@@ -329,7 +329,7 @@ Partial Public Class FrmH1003FT
 			'Shift key 時ファンクションキー非表示
 			CntFP.cntsubFP_Disp(2)
 
-		ElseIf e.KeyCode >= 112 And e.KeyCode <= 135 Then
+		ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
 
 			'F1キー('01)～F24キー('24)
 			CntFP.Focus()

@@ -1361,15 +1361,15 @@ Partial Public Class FrmH1003FT
         End With
 
         '自由区分ﾏｽﾀ項目印字
-        Me.ItemFreeKbn1.ItemText = fncGetSName(91, 0) & "*:"
+        Me.ItemFreeKbn1.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No91, 0) & "*:"
         ' Free-category captions use codes 91 to 97 with sub-code 0, each followed by "*:". A
         ' Nothing result becomes an empty string under &, which leaves the caption as just "*:".
-        Me.ItemFreeKbn2.ItemText = fncGetSName(92, 0) & "*:"
-        Me.ItemFreeKbn3.ItemText = fncGetSName(93, 0) & "*:"
-        Me.ItemFreeKbn4.ItemText = fncGetSName(94, 0) & "*:"
-        Me.ItemFreeKbn5.ItemText = fncGetSName(95, 0) & "*:"
-        Me.ItemFreeKbn6.ItemText = fncGetSName(96, 0) & "*:"
-        Me.ItemFreeKbn7.ItemText = fncGetSName(97, 0) & "*:"
+        Me.ItemFreeKbn2.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No92, 0) & "*:"
+        Me.ItemFreeKbn3.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No93, 0) & "*:"
+        Me.ItemFreeKbn4.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No94, 0) & "*:"
+        Me.ItemFreeKbn5.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No95, 0) & "*:"
+        Me.ItemFreeKbn6.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No96, 0) & "*:"
+        Me.ItemFreeKbn7.ItemText = fncGetSName(FrmFreeSelection.FreeKbn.No97, 0) & "*:"
 
         ' Each Tag uses the FreeKbn member whose number matches the code in that control's
         ' caption: ItemFreeKbn1 goes with 91 and No91, through ItemFreeKbn7 with 97 and No97. The
