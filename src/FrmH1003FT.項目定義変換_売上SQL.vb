@@ -211,9 +211,9 @@ Partial Public Class FrmH1003FT
         ' Only customers that are not deleted and have a Z row are returned.
         strFrom += "   AND A.CD  = Z.ZCD "
         '保有条件
-        For Each objSubTable As SubHoyu In [Enum].GetValues(GetType(SubHoyu))
+        For Each eSubHoyu As SubHoyu In [Enum].GetValues(GetType(SubHoyu))
             ' One condition is added per SubHoyu value, and all of them go into the outer WHERE.
-            strFrom += getSqlExistsHoyu(objSubTable, False)
+            strFrom += getSqlExistsHoyu(eSubHoyu, False)
         Next
         ' The order matters. The WHERE fragments all begin with AND and extend the subquery's
         ' WHERE above. The HAVING follows GROUP BY KYAKU, and strFrom closes the subquery as Z
