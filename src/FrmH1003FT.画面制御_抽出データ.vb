@@ -31,7 +31,6 @@ Partial Public Class FrmH1003FT
 	Private Sub subCommand_処理()
 
 		'--- 呼び出し機能 C:000 ビット --->
-		Dim intI As Integer
 
 		With gudtラジオボックス項目Data(2)
 			Select Case .mintFlag
@@ -304,10 +303,8 @@ Partial Public Class FrmH1003FT
 			backBrush2 = Brushes.White
 		End If
 
-		Dim bounds As Drawing.Rectangle = e.Bounds
-
 		'strTitleの矩形
-		Dim titleBounds As New Drawing.Rectangle(bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
+		Dim titleBounds As New Drawing.Rectangle(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
 
 		'文字列描画の設定
 		Dim format1 As New Drawing.StringFormat()
@@ -332,7 +329,7 @@ Partial Public Class FrmH1003FT
 			'Shift key 時ファンクションキー非表示
 			CntFP.cntsubFP_Disp(2)
 
-		ElseIf e.KeyCode >= 112 And e.KeyCode <= 135 Then
+		ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
 
 			'F1キー('01)～F24キー('24)
 			CntFP.Focus()
@@ -542,8 +539,8 @@ Partial Public Class FrmH1003FT
 
 				' Text is converted to Long implicitly. Empty or non-numeric text throws
 				' InvalidCastException here.
-				FROM_kana = CType(itemCtl.FromText, TextBox).Text
-				TO_kana = CType(itemCtl.ToText, TextBox).Text
+				FROM_kana = itemCtl.FromText.Text
+				TO_kana = itemCtl.ToText.Text
 
 				' Bounds left at their initial values mean the item is unused, so no condition is
 				' added.
@@ -731,7 +728,6 @@ Partial Public Class FrmH1003FT
 	Private Sub Sub前回抽出取消()
 
 		Dim intI As Integer
-		Dim intRow As Integer
 		Dim drssr As DataRow
 		Dim intIsNmew As Integer
 
@@ -739,7 +735,6 @@ Partial Public Class FrmH1003FT
 		gFkey(6) = False
 		subFkey_Function()
 
-		intRow = gdtbKMF.Rows.Count
 		' Walks backwards because RemoveAt shifts later rows down. A forward loop would skip the
 		' row after each removal.
 		For intI = gdtbKMF.Rows.Count - 1 To 0 Step -1
