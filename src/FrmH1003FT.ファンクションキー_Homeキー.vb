@@ -24,23 +24,23 @@ Partial Public Class FrmH1003FT
         Else
             ' In Visual Basic an empty string compares equal to Nothing, so a blank box takes this
             ' branch.
-            If CType(txtDM発行T, TextBox).Text = Nothing Then
+            If txtDM発行T.Text = Nothing Then
                 ' A blank upper bound is filled with the initial To value of item 12, and focus is
                 ' kept here.
-                CType(txtDM発行T, TextBox).Text = CStr(gudt項目Data(12).mlngInitTo)
-                CType(txtDM発行T, Control).Focus()
+                txtDM発行T.Text = CStr(gudt項目Data(12).mlngInitTo)
+                txtDM発行T.Focus()
                 gblnERR_On = True
             End If
 
             ' Both bounds are compared as integers. A From above To shows message 16/16 and
             ' returns focus to the To box.
-            If CInt(CType(txtDM発行F, TextBox).Text) > CInt(CType(txtDM発行T, TextBox).Text) Then
+            If CInt(txtDM発行F.Text) > CInt(txtDM発行T.Text) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) Then
                         Me.CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                     CntFP.cntsubFP_Disp(5)
-                    CType(txtDM発行T, Control).Focus()
+                    txtDM発行T.Focus()
                     gblnERR_On = True
                 End With
             Else
@@ -62,9 +62,9 @@ Partial Public Class FrmH1003FT
         ' 0 for zero or non-numeric text, which leaves the flag alone.
         If gudt項目Data(12).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
-                If CType(txtDM発行F, TextBox).Text = Nothing Then
+                If txtDM発行F.Text = Nothing Then
                 Else
-                    If Val(CType(txtDM発行F, TextBox).Text) <> 0 Then
+                    If Val(txtDM発行F.Text) <> 0 Then
                         gblnFromTo = True
                     End If
                 End If
@@ -350,106 +350,106 @@ Partial Public Class FrmH1003FT
                     ' True here.
                     Select Case ActiveControl.Name
                         Case "txt加入店舗F"
-                            CType(txt加入店舗F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt加入店舗F.Text = Format(.mlngOutCD, "#0")
                             lbl加入店舗F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt加入店舗T"
-                            CType(txt加入店舗T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt加入店舗T.Text = Format(.mlngOutCD, "#0")
                             lbl加入店舗T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt郵便番号F"
-                            CType(txt郵便番号F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt郵便番号F.Text = Format(.mlngOutCD, "#0")
                             lbl郵便番号F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt郵便番号T"
-                            CType(txt郵便番号T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt郵便番号T.Text = Format(.mlngOutCD, "#0")
                             lbl郵便番号T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt担当者F"
-                            CType(txt担当者F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt担当者F.Text = Format(.mlngOutCD, "#0")
                             lbl担当者F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt担当者T"
-                            CType(txt担当者T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt担当者T.Text = Format(.mlngOutCD, "#0")
                             lbl担当者T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt地区F"
-                            CType(txt地区F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt地区F.Text = Format(.mlngOutCD, "#0")
                             lbl地区F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt地区T"
-                            CType(txt地区T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt地区T.Text = Format(.mlngOutCD, "#0")
                             lbl地区T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txtランクF"
-                            CType(txtランクF, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txtランクF.Text = Format(.mlngOutCD, "#0")
                             lblランクF.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txtランクT"
-                            CType(txtランクT, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txtランクT.Text = Format(.mlngOutCD, "#0")
                             lblランクT.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt商圏F"
-                            CType(txt商圏F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt商圏F.Text = Format(.mlngOutCD, "#0")
                             lbl商圏F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt商圏T"
-                            CType(txt商圏T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt商圏T.Text = Format(.mlngOutCD, "#0")
                             lbl商圏T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt抽出リストF"
-                            CType(txt抽出リストF, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt抽出リストF.Text = Format(.mlngOutCD, "#0")
                             lbl抽出リストF.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt抽出リストT"
-                            CType(txt抽出リストT, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt抽出リストT.Text = Format(.mlngOutCD, "#0")
                             lbl抽出リストT.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt職業F"
-                            CType(txt職業F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt職業F.Text = Format(.mlngOutCD, "#0")
                             lbl職業F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt職業T"
-                            CType(txt職業T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt職業T.Text = Format(.mlngOutCD, "#0")
                             lbl職業T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt売上店舗F"
-                            CType(txt売上店舗F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt売上店舗F.Text = Format(.mlngOutCD, "#0")
                             lbl売上店舗F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt売上店舗T"
-                            CType(txt売上店舗T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt売上店舗T.Text = Format(.mlngOutCD, "#0")
                             lbl売上店舗T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt売上部門F"
-                            CType(txt売上部門F, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt売上部門F.Text = Format(.mlngOutCD, "#0")
                             lbl売上部門F.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
 
                         Case "txt売上部門T"
-                            CType(txt売上部門T, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt売上部門T.Text = Format(.mlngOutCD, "#0")
                             lbl売上部門T.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                         Case "txt発行店舗"
-                            CType(txt発行店舗, TextBox).Text = Format(.mlngOutCD, "#0")
+                            txt発行店舗.Text = Format(.mlngOutCD, "#0")
                             lbl発行店舗.Text = .mstrOutNM.Trim
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     End Select

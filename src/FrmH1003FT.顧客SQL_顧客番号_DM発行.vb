@@ -212,8 +212,8 @@ Partial Public Class FrmH1003FT
         '' 規格 --------------------------------------------------------
         If Me.ItemKikaku.ItemInfo.mintFlag = 1 Then
             ' The text is converted to Long here. It must already be numeric when this runs.
-            Dim lngFrom As Long = CType(Me.ItemKikaku.FromText, TextBox).Text
-            Dim lngTo As Long = CType(Me.ItemKikaku.ToText, TextBox).Text
+            Dim lngFrom As Long = Me.ItemKikaku.FromText.Text
+            Dim lngTo As Long = Me.ItemKikaku.ToText.Text
 
             ' No clause is added while both boxes still hold their initial values.
             If lngFrom = Me.ItemKikaku.ItemInfo.mlngInitFrom And lngTo = Me.ItemKikaku.ItemInfo.mlngInitTo Then
