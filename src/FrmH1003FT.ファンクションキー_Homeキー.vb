@@ -89,8 +89,6 @@ Partial Public Class FrmH1003FT
     ''' below lasts until the next key.
     ''' </summary>
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
-        Dim strDMFlg As String = ""
-
         CntFP.mcntFPstrMsg = ""
         CntFP.cntsubFP_Disp(5) 'メッセージ表示
 

@@ -43,7 +43,6 @@ Partial Public Class FrmH1003FT
 
         strGROUP_BY = " GROUP BY KYAKU "
         strHAVING = ""
-        strMAIN2 = ""
 
         ' FLAG is 1 on every grouped row of Z. The outer filter NVL(Z.FLAG, 0) = 0 therefore keeps
         ' only customers with no Z row, so URKEIS and KSUU in the result are always 0.
@@ -210,7 +209,6 @@ Partial Public Class FrmH1003FT
     ''' </summary>
     Function fncHINBAN_Nm_Get(ByVal strCd As String) As String
 
-        Dim myobjBackupData(0) As Object
         fncHINBAN_Nm_Get = Nothing
 
         With gobjHINBAN
@@ -233,15 +231,12 @@ Partial Public Class FrmH1003FT
 
         If gblnChk_Cancel = True Or txt売上品番F.NnsErrValue Then
         Else
-            Dim strValue As String
-
             If txt売上品番F.Text = Nothing Then
                 txt売上品番F.Text = gudt項目Data(32).mstrInitFrom
                 gblnERR_On = True
             End If
 
-            strValue = txt売上品番F.Text
-            lbl売上品番F.Text = fncHINBAN_Nm_Get(strValue)
+            lbl売上品番F.Text = fncHINBAN_Nm_Get(txt売上品番F.Text)
 
             ' gblnFromTo is armed only by Enter in the KeyDown handler, when the copy flag is set.
             If gblnFromTo = True Then
@@ -262,8 +257,6 @@ Partial Public Class FrmH1003FT
 
         If gblnChk_Cancel = True Or txt売上品番T.NnsErrValue Then
         Else
-            Dim strValue As String
-
             If txt売上品番T.Text = Nothing Then
                 txt売上品番T.Text = gudt項目Data(32).mstrInitTo
                 txt売上品番T.Focus()
@@ -283,8 +276,7 @@ Partial Public Class FrmH1003FT
                 End With
 
             Else
-                strValue = txt売上品番T.Text
-                lbl売上品番T.Text = fncHINBAN_Nm_Get(strValue)
+                lbl売上品番T.Text = fncHINBAN_Nm_Get(txt売上品番T.Text)
 
                 ' A valid range clears any range message left from before.
                 CntFP.mcntFPstrMsg = ""

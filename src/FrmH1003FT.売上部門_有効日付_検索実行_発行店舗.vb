@@ -626,13 +626,10 @@ Partial Public Class FrmH1003FT
         '---------------------------------------------------------------------------
 
         Dim strSQL As String
-        Dim strJYOUKEN As String                          ' 条件文
         Dim bln発行店舗指定 As Boolean
         Dim int発行店舗 As Integer
 
         Fnc顧客_MakeSQL = Nothing
-        strSQL = Nothing
-        strJYOUKEN = Nothing
 
         bln発行店舗指定 = False
         int発行店舗 = 0

@@ -281,14 +281,11 @@ Partial Public Class FrmH1003FT
     ''' </summary>
     ''' <returns></returns>
     Public Function Fnc顧客売上_MakeSQL() As String
-        Dim strSQL As String = ""
-
         Dim strSELECT2 As String = ""
         Dim strFROM2 As String = ""
         Dim strWHERE2 As String = ""
         Dim strGROUP2 As String = ""
         Dim strHAVING2 As String = ""
-        Dim strORDER2 As String = ""
         Dim strWHERE1 As String = ""
 
         ''多項目保有情報抽出
@@ -307,7 +304,6 @@ Partial Public Class FrmH1003FT
         strWHERE2 = ""
         strGROUP2 = " GROUP BY KYAKU "
         strHAVING2 = ""
-        strORDER2 = ""
 
         strFROM2 &= "( SELECT "
         strFROM2 &= "       NVL(Y.KYAKU , 0 )  AS ZCD "
@@ -386,13 +382,11 @@ Partial Public Class FrmH1003FT
     ''' </summary>
     ''' <returns></returns>
     Public Function Fnc顧客売上_MakeSQL_Not() As String
-        Dim strSQL As String = ""
         Dim strSELECT2 As String = ""
         Dim strFROM2 As String = ""
         Dim strWHERE2 As String = ""
         Dim strGROUP2 As String = ""
         Dim strHAVING2 As String = ""
-        Dim strORDER2 As String = ""
         Dim strWHERE1 As String = ""
 
         ' ''多項目保有情報抽出
@@ -408,7 +402,6 @@ Partial Public Class FrmH1003FT
         strWHERE2 = ""
         strGROUP2 = " GROUP BY KYAKU "
         strHAVING2 = ""
-        strORDER2 = ""
 
         strFROM2 &= "( SELECT "
         ' FLAG is always 1 in every Z row. With the outer join on Z and the closing NVL(Z.FLAG, 0)
