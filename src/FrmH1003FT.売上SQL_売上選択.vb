@@ -664,15 +664,15 @@ Partial Public Class FrmH1003FT
 
     Public Function fncBUMON_Nm_Get(ByVal intCd As Integer) As String
 
-        Dim myobjBackupData(0) As Object
+        Dim objKEY(0) As Object
         Dim myDatarow As DataRow
         fncBUMON_Nm_Get = Nothing
 
         ' The name is looked up only when mintFlag is 1; otherwise it returns Nothing.
         ' DataRowCollection.Find needs a primary key on gdtbBumon and throws without one.
         If gudt項目Data(25).mintFlag = 1 Then
-            myobjBackupData(0) = intCd
-            myDatarow = gdtbBumon.Rows.Find(myobjBackupData)
+            objKEY(0) = intCd
+            myDatarow = gdtbBumon.Rows.Find(objKEY)
             If myDatarow Is Nothing Then
                 Exit Function
             End If

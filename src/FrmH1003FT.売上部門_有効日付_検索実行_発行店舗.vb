@@ -491,7 +491,7 @@ Partial Public Class FrmH1003FT
         End If
     End Function
 
-    Private Sub txt発行店舗F_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt発行店舗.DoubleClick
+    Private Sub txt発行店舗_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt発行店舗.DoubleClick
         Call subタグ処理()
     End Sub
 
