@@ -491,7 +491,7 @@ Partial Public Class FrmH1003FT
         End If
     End Function
 
-    Private Sub txt発行店舗F_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt発行店舗.DoubleClick
+    Private Sub txt発行店舗_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt発行店舗.DoubleClick
         Call subタグ処理()
     End Sub
 
@@ -626,13 +626,10 @@ Partial Public Class FrmH1003FT
         '---------------------------------------------------------------------------
 
         Dim strSQL As String
-        Dim strJYOUKEN As String                          ' 条件文
         Dim bln発行店舗指定 As Boolean
         Dim int発行店舗 As Integer
 
         Fnc顧客_MakeSQL = Nothing
-        strSQL = Nothing
-        strJYOUKEN = Nothing
 
         bln発行店舗指定 = False
         int発行店舗 = 0

@@ -212,8 +212,8 @@ Partial Public Class FrmH1003FT
         '' 規格 --------------------------------------------------------
         If Me.ItemKikaku.ItemInfo.mintFlag = 1 Then
             ' The text is converted to Long here. It must already be numeric when this runs.
-            Dim lngFrom As Long = CType(Me.ItemKikaku.FromText, TextBox).Text
-            Dim lngTo As Long = CType(Me.ItemKikaku.ToText, TextBox).Text
+            Dim lngFrom As Long = Me.ItemKikaku.FromText.Text
+            Dim lngTo As Long = Me.ItemKikaku.ToText.Text
 
             ' No clause is added while both boxes still hold their initial values.
             If lngFrom = Me.ItemKikaku.ItemInfo.mlngInitFrom And lngTo = Me.ItemKikaku.ItemInfo.mlngInitTo Then
@@ -281,14 +281,11 @@ Partial Public Class FrmH1003FT
     ''' </summary>
     ''' <returns></returns>
     Public Function Fnc顧客売上_MakeSQL() As String
-        Dim strSQL As String = ""
-
         Dim strSELECT2 As String = ""
         Dim strFROM2 As String = ""
         Dim strWHERE2 As String = ""
         Dim strGROUP2 As String = ""
         Dim strHAVING2 As String = ""
-        Dim strORDER2 As String = ""
         Dim strWHERE1 As String = ""
 
         ''多項目保有情報抽出
@@ -307,7 +304,6 @@ Partial Public Class FrmH1003FT
         strWHERE2 = ""
         strGROUP2 = " GROUP BY KYAKU "
         strHAVING2 = ""
-        strORDER2 = ""
 
         strFROM2 &= "( SELECT "
         strFROM2 &= "       NVL(Y.KYAKU , 0 )  AS ZCD "
@@ -386,13 +382,11 @@ Partial Public Class FrmH1003FT
     ''' </summary>
     ''' <returns></returns>
     Public Function Fnc顧客売上_MakeSQL_Not() As String
-        Dim strSQL As String = ""
         Dim strSELECT2 As String = ""
         Dim strFROM2 As String = ""
         Dim strWHERE2 As String = ""
         Dim strGROUP2 As String = ""
         Dim strHAVING2 As String = ""
-        Dim strORDER2 As String = ""
         Dim strWHERE1 As String = ""
 
         ' ''多項目保有情報抽出
@@ -408,7 +402,6 @@ Partial Public Class FrmH1003FT
         strWHERE2 = ""
         strGROUP2 = " GROUP BY KYAKU "
         strHAVING2 = ""
-        strORDER2 = ""
 
         strFROM2 &= "( SELECT "
         ' FLAG is always 1 in every Z row. With the outer join on Z and the closing NVL(Z.FLAG, 0)
