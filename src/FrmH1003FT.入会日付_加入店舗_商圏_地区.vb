@@ -332,7 +332,6 @@ Partial Public Class FrmH1003FT
 	''' it is.
 	''' </summary>
 	Private Sub subGetTenpoNM()
-		Dim sqlCheck As String = Nothing
 		Dim KEY_COL(0) As DataColumn
 
 		'Keyセット
@@ -353,7 +352,6 @@ Partial Public Class FrmH1003FT
 
 	End Sub
 	Private Sub subGetBumonNM()
-		Dim sqlCheck As String = Nothing
 		Dim KEY_COL(0) As DataColumn
 
 		'Keyセット
@@ -373,7 +371,6 @@ Partial Public Class FrmH1003FT
 
 	End Sub
 	Private Sub subGetTantoNM()
-		Dim sqlCheck As String = Nothing
 		Dim KEY_COL(0) As DataColumn
 
 		'Keyセット
@@ -394,7 +391,6 @@ Partial Public Class FrmH1003FT
 	End Sub
 
 	Private Sub subGetZipNM()
-		Dim sqlCheck As String = Nothing
 		Dim KEY_COL(0) As DataColumn
 
 		'Keyセット
@@ -432,7 +428,6 @@ Partial Public Class FrmH1003FT
 	''' ByRef, so a table created here replaces the caller's Nothing variable.
 	''' </summary>
 	Private Sub subGetSname(ByVal inMain As Integer, ByRef DataTable As DataTable)
-		Dim sqlCheck As String = Nothing
 		Dim KEY_COL(0) As DataColumn
 
 		'Keyセット
