@@ -365,8 +365,6 @@ Partial Public Class FrmH1003FT
 
         If gblnChk_Cancel = True Or txtランクT.NnsErrValue = True Then
         Else
-            Dim ObjCommDB As clsCommDB.mclsCommDB
-
             '入力チェック処理
             If txtランクT.Text = Nothing Then
                 txtランクT.Text = gudt項目Data(5).mlngInitTo
@@ -377,17 +375,15 @@ Partial Public Class FrmH1003FT
             ' The ranks are compared as integers, not as text, so 10 sorts above 9.
             If CInt(txtランクF.Text) > CInt(txtランクT.Text) Then
                 'True:範囲指定エラーMSG
-                ObjCommDB = gobjCommDB
                 ' Message 16,16 is the range error text. If it cannot be fetched, the panel is
                 ' redrawn with whatever message it already holds.
-                If ObjCommDB.FncGET_MSG(16, 16) = True Then
-                    CntFP.mcntFPstrMsg = ObjCommDB.mstrMsg_1
+                If gobjCommDB.FncGET_MSG(16, 16) = True Then
+                    CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
                 End If
                 CntFP.cntsubFP_Disp(5)
 
                 txtランクT.Focus()
                 gblnERR_On = True
-                ObjCommDB = Nothing
             Else
                 'False:CtrlのClear
                 CntFP.mcntFPstrMsg = ""
