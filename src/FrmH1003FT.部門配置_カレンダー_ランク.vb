@@ -76,7 +76,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt入会日付F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt入会日付F.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -88,7 +88,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt入会日付T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt入会日付T.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -100,7 +100,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt集計期間F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt集計期間F.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -112,7 +112,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt集計期間T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt集計期間T.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -124,7 +124,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt最終来店日F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt最終来店日F.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -136,7 +136,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt最終来店日T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt最終来店日T.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -148,7 +148,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt売上日付F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt売上日付F.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -160,7 +160,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt売上日付T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt売上日付T.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -173,7 +173,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt有効日付F.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt有効日付F.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
@@ -185,7 +185,7 @@ Partial Public Class FrmH1003FT
                 If IsDate(Format(Val(Replace(txt有効日付T.Text, "/", "")), "0000/00/00")) = True Then
                     objMcal.mclMCalender1.SelectionEnd = Format(CInt(Replace(txt有効日付T.Text, "/", "")), "0000/00/00")
                 Else
-                    objMcal.mclMCalender1.SelectionEnd = Format(Int(gintSTART_Date), "0000/00/00")
+                    objMcal.mclMCalender1.SelectionEnd = Format(gintSTART_Date, "0000/00/00")
                 End If
                 objMcal.Text = "年月日の選択"
 
