@@ -557,8 +557,8 @@ Partial Public Class FrmH1003FT
         End If
     End Sub
     Private Sub cbo職業T_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbo職業T.SelectionChangeCommitted
-        Dim objROWF As DataRow = gdtbSykgy.Rows(cbo職業T.SelectedIndex)
-        txt職業T.Text = Format(CInt(objROWF("CD")), "####0")
+        Dim objROWT As DataRow = gdtbSykgy.Rows(cbo職業T.SelectedIndex)
+        txt職業T.Text = Format(CInt(objROWT("CD")), "####0")
     End Sub
 
 #End Region
