@@ -354,8 +354,8 @@ Partial Class FrmH1003FT
         Me.txt郵便番号F.NnsExitCheck = True
         Me.txt郵便番号F.NnsFormat = ""
         Me.txt郵便番号F.NnsMaxByte = 8
-        Me.txt郵便番号F.NnsMaxValue = CType(99999999D, Decimal)
-        Me.txt郵便番号F.NnsMinValue = CType(0D, Decimal)
+        Me.txt郵便番号F.NnsMaxValue = 99999999D
+        Me.txt郵便番号F.NnsMinValue = 0D
         Me.txt郵便番号F.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.全て
         Me.txt郵便番号F.NnsMsg = ""
         Me.txt郵便番号F.NnsNextFocus = True
@@ -383,8 +383,8 @@ Partial Class FrmH1003FT
         Me.txt郵便番号T.NnsExitCheck = True
         Me.txt郵便番号T.NnsFormat = ""
         Me.txt郵便番号T.NnsMaxByte = 8
-        Me.txt郵便番号T.NnsMaxValue = CType(9999999D, Decimal)
-        Me.txt郵便番号T.NnsMinValue = CType(0D, Decimal)
+        Me.txt郵便番号T.NnsMaxValue = 9999999D
+        Me.txt郵便番号T.NnsMinValue = 0D
         Me.txt郵便番号T.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.全て
         Me.txt郵便番号T.NnsMsg = ""
         Me.txt郵便番号T.NnsNextFocus = True
@@ -447,8 +447,8 @@ Partial Class FrmH1003FT
         Me.txtDM発行F.NnsExitCheck = True
         Me.txtDM発行F.NnsFormat = ""
         Me.txtDM発行F.NnsMaxByte = 2
-        Me.txtDM発行F.NnsMaxValue = CType(99D, Decimal)
-        Me.txtDM発行F.NnsMinValue = CType(0D, Decimal)
+        Me.txtDM発行F.NnsMaxValue = 99D
+        Me.txtDM発行F.NnsMinValue = 0D
         Me.txtDM発行F.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
         Me.txtDM発行F.NnsMsg = ""
         Me.txtDM発行F.NnsNextFocus = True
@@ -476,8 +476,8 @@ Partial Class FrmH1003FT
         Me.txtDM発行T.NnsExitCheck = True
         Me.txtDM発行T.NnsFormat = ""
         Me.txtDM発行T.NnsMaxByte = 2
-        Me.txtDM発行T.NnsMaxValue = CType(99D, Decimal)
-        Me.txtDM発行T.NnsMinValue = CType(0D, Decimal)
+        Me.txtDM発行T.NnsMaxValue = 99D
+        Me.txtDM発行T.NnsMinValue = 0D
         Me.txtDM発行T.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
         Me.txtDM発行T.NnsMsg = ""
         Me.txtDM発行T.NnsNextFocus = True
@@ -760,8 +760,8 @@ Partial Class FrmH1003FT
         Me.txt発行店舗.NnsExitCheck = True
         Me.txt発行店舗.NnsFormat = ""
         Me.txt発行店舗.NnsMaxByte = 5
-        Me.txt発行店舗.NnsMaxValue = CType(99999D, Decimal)
-        Me.txt発行店舗.NnsMinValue = CType(0D, Decimal)
+        Me.txt発行店舗.NnsMaxValue = 99999D
+        Me.txt発行店舗.NnsMinValue = 0D
         Me.txt発行店舗.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
         Me.txt発行店舗.NnsMsg = "範囲エラー"
         Me.txt発行店舗.NnsNextFocus = True
@@ -815,8 +815,8 @@ Partial Class FrmH1003FT
         Me.txtランクT.NnsExitCheck = True
         Me.txtランクT.NnsFormat = ""
         Me.txtランクT.NnsMaxByte = 2
-        Me.txtランクT.NnsMaxValue = CType(99D, Decimal)
-        Me.txtランクT.NnsMinValue = CType(0D, Decimal)
+        Me.txtランクT.NnsMaxValue = 99D
+        Me.txtランクT.NnsMinValue = 0D
         Me.txtランクT.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
         Me.txtランクT.NnsMsg = ""
         Me.txtランクT.NnsNextFocus = True
@@ -844,8 +844,8 @@ Partial Class FrmH1003FT
         Me.txtランクF.NnsExitCheck = True
         Me.txtランクF.NnsFormat = ""
         Me.txtランクF.NnsMaxByte = 2
-        Me.txtランクF.NnsMaxValue = CType(99D, Decimal)
-        Me.txtランクF.NnsMinValue = CType(0D, Decimal)
+        Me.txtランクF.NnsMaxValue = 99D
+        Me.txtランクF.NnsMinValue = 0D
         Me.txtランクF.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
         Me.txtランクF.NnsMsg = ""
         Me.txtランクF.NnsNextFocus = True
@@ -873,8 +873,8 @@ Partial Class FrmH1003FT
         Me.txt地区T.NnsExitCheck = True
         Me.txt地区T.NnsFormat = ""
         Me.txt地区T.NnsMaxByte = 5
-        Me.txt地区T.NnsMaxValue = CType(99999D, Decimal)
-        Me.txt地区T.NnsMinValue = CType(0D, Decimal)
+        Me.txt地区T.NnsMaxValue = 99999D
+        Me.txt地区T.NnsMinValue = 0D
         Me.txt地区T.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
         Me.txt地区T.NnsMsg = ""
         Me.txt地区T.NnsNextFocus = True

@@ -51,7 +51,7 @@ Namespace Frm部門選択
             mdtbBumon.Columns.Add("CD", GetType(Integer))
             mdtbBumon.Columns.Add("NM", GetType(String))
             Using rd = clsMaster.mclsMaster.fncReader(mcnnMate, "SELECT CD, NM FROM BUMON WHERE KAISYA = :p0 AND CD BETWEEN :p1 AND :p2 AND GRP BETWEEN :p3 AND :p4 AND DELDATE = 0 ORDER BY CD",
-                                                      CInt(gobjcommDB.Xml初期設定.Xml会社), mintBumon_S, mintBumon_E, mintGroup_S, mintGroup_E)
+                                                      gobjcommDB.Xml初期設定.Xml会社, mintBumon_S, mintBumon_E, mintGroup_S, mintGroup_E)
                 While rd.Read()
                     mdtbBumon.Rows.Add(CInt(rd("CD")), rd("NM").ToString)
                 End While
