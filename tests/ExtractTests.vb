@@ -1,5 +1,5 @@
-' Extraction on the main window as the user drives it (issue 8) and the SQL each extraction mode
-' builds, run through the Oracle stand-in against rows each test inserts (issue 3): target range,
+' Extraction on the main window as the user drives it and the SQL each extraction mode
+' builds, run through the Oracle stand-in against rows each test inserts: target range,
 ' conditions on the 顧客選択 / 売上選択 tabs, 上記条件 / 上記条件以外, 税抜き / 税込み, then F11, F6, F3.
 ' The screen settings file is written with 売上部門 as a department pick (flag 10) and the issuing
 ' store on (flag 33 = 1), as a site sets them; Dispose deletes it so the program writes its default again.
@@ -217,7 +217,7 @@ Public Class ExtractTests
            End Sub)
     End Sub
 
-    ' Issue 25: a site's settings with 売上商品's To box on, 売上品番 copied From→To and 集計期間 on.
+    ' A site's settings with 売上商品's To box on, 売上品番 copied From→To and 集計期間 on.
     <Fact>
     Public Sub 画面定義_売上商品のTo欄_品番はEnterでだけ写す_集計期間の文字()
         Ui(Sub()
@@ -238,7 +238,7 @@ Public Class ExtractTests
            End Sub)
     End Sub
 
-    ' Issue 19: a click on a tab the range does not allow leaves the allowed page on screen; 全対象 allows both.
+    ' A click on a tab the range does not allow leaves the allowed page on screen; 全対象 allows both.
     <Fact>
     Public Sub 範囲が許さないタブのクリックは許すページを残す()
         Ui(Sub()

@@ -1,5 +1,5 @@
-' Issue 7: the 顧客区分 buttons (FrmFreeSelection, captions from other names 91..97) and the 保有情報 ranges
-' limiting F11. Issue 6: master names on the screen, the combo lists, the Home-key / double-click look-up
+' The 顧客区分 buttons (FrmFreeSelection, captions from other names 91..97) and the 保有情報 ranges
+' limiting F11. Master names on the screen, the combo lists, the Home-key / double-click look-up
 ' dialog and the calendar, each driven through the main form's own handlers.
 Public Class FreeTests
 
@@ -242,7 +242,7 @@ Public Class FreeTests
                OnDialog(Of FrmMCalendar.mFrmMCalendar)(Sub(d) d.btnCancel.PerformClick())
                Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Home))
                Assert.Equal(before, f.txt入会日付T.Text)
-               ' Issue 25: text that is no date (pasted) opens the calendar on the start date.
+               ' Text that is no date (pasted) opens the calendar on the start date.
                f.ActiveControl = f.txt入会日付T
                f.txt入会日付T.Text = "abc"
                Dim shown As Date

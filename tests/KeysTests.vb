@@ -1,4 +1,4 @@
-' Keys of the main window (issue 5) and the staff, settings and close keys (issue 11), pressed through
+' Keys of the main window and the staff, settings and close keys, pressed through
 ' the forms' own KeyDown handlers as the keyboard presses them.
 Public Class KeysTests
 
@@ -37,7 +37,7 @@ Public Class KeysTests
         Return String.Join("|", f.CntFP.Controls.OfType(Of Label)().Select(Function(l) l.Text.Replace(vbCrLf, " ")))
     End Function
 
-    ' Issue 5: number field, range message, F11, a disabled key, the Shift row, the staff name.
+    ' Number field, range message, F11, a disabled key, the Shift row, the staff name.
     <Fact> Public Sub Keys_on_the_main_window()
         Ui(Sub()
                Reset()
@@ -82,7 +82,7 @@ Public Class KeysTests
            End Sub)
     End Sub
 
-    ' Issue 11: staff asked at start until chosen (with its password), Shift+F1 with a wrong password
+    ' Staff asked at start until chosen (with its password), Shift+F1 with a wrong password
     ' keeps the staff, Shift+F5 settings behind the master password, the list (F12), F1 closes and saves.
     <Fact> Public Sub Staff_settings_and_close_keys()
         Ui(Sub()
@@ -137,7 +137,7 @@ Public Class KeysTests
                    ShiftF(f, 5)
                    Assert.True(afterF12, "settings open after F12")
 
-                   ' F11, F12 and F1 in the list (issue 20): the list keeps the staff changed to.
+                   ' F11, F12 and F1 in the list: the list keeps the staff changed to.
                    Kmf(5, "顧客5")
                    f.CntFP.cntFkey_Down_Chk(11)
                    OnDialog(Of KmfList.Frm顧客抽出一覧_I)(Sub(l) l.CntFP.cntFkey_Down_Chk(1))

@@ -187,7 +187,7 @@ Public Class ListTests
            End Sub)
     End Sub
 
-    ' Issue 25: a click on the 対象 header sorts the grid alone; a highlighted row still adds its own customer.
+    ' A click on the 対象 header sorts the grid alone; a highlighted row still adds its own customer.
     <Fact>
     Public Sub F2_AfterTickHeaderSort_AddsTheHighlightedCustomer()
         Ui(Sub()
@@ -208,7 +208,7 @@ Public Class ListTests
            End Sub)
     End Sub
 
-    ' Issue 25: customers gone from KMF since F11 give an empty list; without the column file the list
+    ' Customers gone from KMF since F11 give an empty list; without the column file the list
     ' shows message 90 and closes.
     <Fact>
     Public Sub F12_NoCustomerLeftOrNoColumnFile()

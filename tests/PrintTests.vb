@@ -1,4 +1,4 @@
-' Printing from the list (issue 10): keys 5 即印, 6 印字, 7 ＰＤＦ and 9 DM印刷 of Frm顧客抽出一覧_I,
+' Printing from the list: keys 5 即印, 6 印字, 7 ＰＤＦ and 9 DM印刷 of Frm顧客抽出一覧_I,
 ' each through the main form's F11 (extract) and F12 (list) as a user runs them.
 Public Class PrintTests
 
