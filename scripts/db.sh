@@ -1,5 +1,5 @@
 #!/bin/sh
-# Private MariaDB server standing in for the Oracle server (see DESIGN.md).
+# Private MariaDB server standing in for the Oracle server.
 #   scripts/db.sh          start if not running; load db/*.sql when the schema is missing
 #   scripts/db.sh reload   start if not running; (re)load db/*.sql (drops and recreates the tables)
 #   scripts/db.sh stop     stop the server
