@@ -85,7 +85,7 @@ Public Class FrmFreeSelection
     End Function
 
     ''' <summary>チェックされたコード</summary>
-    Public Function ToArray() As List(Of Integer)
+    Public Function ToList() As List(Of Integer)
         Return clbName.CheckedItems.Cast(Of 区分名称).Select(Function(x) x.mintCD).ToList
     End Function
 

@@ -420,7 +420,7 @@ Partial Public Class FrmH1003FT
 		DebugLog(freeKbn.ToString)
 		If freeSelection.ShowDialog(bindControl.ItemText, selectList) = DialogResult.OK Then
 			bindControl.MultiSelectLabel.Text = freeSelection.ToString
-			bindControl.MultiSelectLabel.Tag = freeSelection.ToArray
+			bindControl.MultiSelectLabel.Tag = freeSelection.ToList
 		End If
 
 	End Sub

@@ -477,7 +477,7 @@ Public Class Frm顧客抽出一覧_I
             End If
         End If
     End Sub
-    Private Sub FrmF1003MT_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub Frm顧客抽出一覧_I_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
         If e.KeyCode = Keys.ShiftKey Then
             CntFP.cntsubFP_Disp(1)
         End If
