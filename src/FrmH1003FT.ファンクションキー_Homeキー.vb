@@ -183,6 +183,7 @@ Partial Public Class FrmH1003FT
                         .lng担当者 = CLng(CntHP.mcntHP_NAME(8))
                         .HeaderTitle = Replace(Replace(gudt項目Data(0).mstrMemo1, "　", ""), " ", "")
                         .HeaderIndex = 0
+                        .HeaderFields = gudt帳票ヘッダー項目Data(1)
                         .mintMODE = 1
 
                         Call SubKMF_DataTable_Out_O()

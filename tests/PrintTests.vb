@@ -4,10 +4,12 @@ Public Class PrintTests
 
     ' Adds customers 1..3 named nm(0..2) (names of their own per test: printed files of other tests may land
     ' late), extracts them with F11, opens the list with F12, unticks customer 3 (as a click on its 対象 box
-    ' does, the highlight staying on row 1) and runs act on the list; then closes it with key 1.
-    Private Sub ListRun(nm() As String, act As Action(Of KmfList.Frm顧客抽出一覧_I))
+    ' does, the highlight staying on row 1) and runs act on the list; then closes it with key 1. With other,
+    ' the other name 999/328 makes F12 open the second list, Frm顧客抽出一覧_O.
+    Private Sub ListRun(nm() As String, act As Action(Of KmfList.Frm顧客抽出一覧_I), Optional other As Boolean = False)
         Reset()
         Kmf(1, nm(0)) : Kmf(2, nm(1)) : Kmf(3, nm(2))
+        If other Then Sql("INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1) VALUES (1, 999, 328, '一覧', 1)")
         Dim err As Exception = Nothing, ran = False
         Dim answer As Action(Of KmfList.Frm顧客抽出一覧_I) = Nothing
         answer = Sub(l)
@@ -25,7 +27,8 @@ Public Class PrintTests
         Ui(Sub()
                Dim f = OpenMain()
                f.CntFP.cntFkey_Down_Chk(11)
-               gFrm顧客抽出一覧_I.lbl抽出.Text = ""  ' the list form is one instance, shown again
+               Dim lst As KmfList.Frm顧客抽出一覧_I = If(other, gFrm顧客抽出一覧_O, gFrm顧客抽出一覧_I)
+               lst.lbl抽出.Text = ""  ' the list form is one instance, shown again
                OnDialog(answer)
                f.CntFP.cntFkey_Down_Chk(12)
                f.Close()
@@ -130,8 +133,8 @@ Public Class PrintTests
     End Sub
 
     ' The save dialog opens on the settings' PDF folder with the suggested name; the user presses Save.
-    <Fact>
-    Public Sub PDF_WritesTickedCustomers()
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub PDF_WritesHeadersAndTickedCustomers(other As Boolean)
         Reset()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "h1003ft_pdf")
         IO.Directory.CreateDirectory(dir)
@@ -141,12 +144,13 @@ Public Class PrintTests
                 Sub(l)
                     OnDialog(Of Form)(Sub(d) d.AcceptButton.PerformClick(), "DialogForm")
                     l.CntFP.cntFkey_Down_Chk(7)
-                End Sub)
+                End Sub, other)
         Dim f = IO.Path.Combine(dir, "顧客抽出_H1003FT.PDF")
         Assert.Equal("%PDF", IO.File.ReadAllText(f).Substring(0, 4))
         Dim s = PdfText(f)
-        Assert.Contains("ＰＤＦ太郎", s)
-        Assert.Contains("ＰＤＦ花子", s)
+        For Each v In {"顧客番号", "顧客名", "ＰＤＦ太郎", "ＰＤＦ花子"}
+            Assert.Contains(v, s)
+        Next
         Assert.DoesNotContain("ＰＤＦ外次郎", s)
     End Sub
 
